@@ -1,0 +1,96 @@
+Imports Singletons
+
+Partial Class frm_Login
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents StatusBar As DevComponents.DotNetBar.Metro.MetroStatusBar
+    Friend WithEvents StatusLabel As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents SmallImageList As System.Windows.Forms.ImageList
+    Friend WithEvents ContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents LargeImageList As System.Windows.Forms.ImageList
+    Friend WithEvents LoginWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents LoginProgress As DevComponents.DotNetBar.ProgressBarItem
+    Friend WithEvents RefreshTimer As System.Windows.Forms.Timer
+    Friend WithEvents MainPanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents LogoBox As System.Windows.Forms.PictureBox
+    Friend WithEvents ItemListView As ComponentOwl.BetterListView.BetterListView
+    Friend WithEvents FormPanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ConnectSymbol As DevComponents.DotNetBar.Controls.SymbolBox
+    Friend WithEvents MessageLabel As DevComponents.DotNetBar.LabelX
+    Friend WithEvents UsernameTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PasswordTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ServerTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents PortTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents UsernameSymbol As DevComponents.DotNetBar.Controls.SymbolBox
+    Friend WithEvents PasswordSymbol As DevComponents.DotNetBar.Controls.SymbolBox
+    Friend WithEvents ServerSymbol As DevComponents.DotNetBar.Controls.SymbolBox
+    Friend WithEvents PortSymbol As DevComponents.DotNetBar.Controls.SymbolBox
+    Friend WithEvents FirstSeparator As DevComponents.DotNetBar.Controls.Line
+    Friend WithEvents SecondSeparator As DevComponents.DotNetBar.Controls.Line
+    Friend WithEvents ThirdSeparator As DevComponents.DotNetBar.Controls.Line
+    Friend WithEvents FourthSeparator As DevComponents.DotNetBar.Controls.Line
+    Friend WithEvents ToggleSymbol As DevComponents.DotNetBar.Controls.SymbolBox
+    Friend WithEvents LoginButton As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ConnectButton As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents HelpMenuItem As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents AboutMenuItem As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonPanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents StatusSymbol As DevComponents.DotNetBar.Controls.SymbolBox
+
+    Private Sub HandleLoad(sender As Object, e As EventArgs)
+        SystemHelpers.Initialize()
+        SystemHelpers.Prepare()
+        ' Accounts load only after both helper steps have run.
+        LoadAccounts()
+    End Sub
+
+    Private Sub SubmitLogin(sender As Object, e As EventArgs) Handles LoginButton.Click
+        ' Fields go through as typed: the port stays text and empty boxes pass empty strings.
+        Dim result As Object = StartLogin(UsernameTextBox.Text, PasswordTextBox.Text, ServerTextBox.Text, PortTextBox.Text, Nothing)
+    End Sub
+
+    Private Function ReportStatus(message As String) As Boolean
+        StatusLabel.Refresh()
+        StatusLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(19349)) & message
+        ' The result does not depend on the message, and the callers shown ignore it.
+        Return ResourceReader.ReadInt32(5812) <> 0
+    End Function
+
+    Private Sub OnItemListMouseDown(sender As Object, e As MouseEventArgs) Handles ItemListView.MouseDown
+        ReportStatus(SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(18278)))
+        ' RunWorkerAsync throws InvalidOperationException while an earlier run is still busy, so
+        ' the worker must be idle when a mouse-down arrives.
+        LoginWorker.RunWorkerAsync()
+    End Sub
+
+    Private Sub OnKeyDownSubmit(sender As Object, e As KeyEventArgs) Handles ItemListView.KeyDown
+        ' Only the key whose code matches the stored integer starts sign-in; every other key falls
+        ' through without effect.
+        If CInt(e.KeyCode) = ResourceReader.ReadInt32(5816) Then
+            ReportStatus(SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(18278)))
+            ' Same rule as the mouse-down path: this key must not be handled again until the
+            ' worker has finished.
+            LoginWorker.RunWorkerAsync()
+        End If
+    End Sub
+
+    Private Sub OnItemReordered(sender As Object, e As ComponentOwl.BetterListView.BetterListViewItemReorderEventArgs) Handles ItemListView.ItemReorder
+        ' Each reorder saves at once, so the saved order always follows the last drag.
+        SaveAccountOrder()
+    End Sub
+
+    Private Sub ResetLoginForm(sender As Object, e As EventArgs) Handles ConnectSymbol.Click
+        ' Assigning Nothing to Text leaves an empty string, so later reads of these boxes never
+        ' see null.
+        UsernameTextBox.Text = Nothing
+        PasswordTextBox.Text = Nothing
+        ServerTextBox.Text = Nothing
+        PortTextBox.Text = Nothing
+        MessageLabel.ForeColor = Color.FromArgb(ResourceReader.ReadInt32(5944))
+        MessageLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(18226))
+        ConnectButton.Visible = ResourceReader.ReadInt32(5948) <> 0
+        ' Any nonzero stored value sets the flag; zero clears it.
+        _loginInProgress = ResourceReader.ReadInt32(5952) <> 0
+        ConnectSymbol.Visible = ResourceReader.ReadInt32(5956) <> 0
+    End Sub
+End Class
