@@ -37,7 +37,7 @@ Partial Class frm_Login
     Friend WithEvents ButtonPanel As DevComponents.DotNetBar.PanelEx
     Friend WithEvents StatusSymbol As DevComponents.DotNetBar.Controls.SymbolBox
 
-    Private Sub HandleLoad(sender As Object, e As EventArgs)
+    Private Sub HandleLoad(sender As Object, e As EventArgs) Handles Me.Load
         SystemHelpers.Initialize()
         SystemHelpers.Prepare()
         ' Accounts load only after both helper steps have run.
@@ -92,5 +92,57 @@ Partial Class frm_Login
         ' Any nonzero stored value sets the flag; zero clears it.
         _loginInProgress = ResourceReader.ReadInt32(5952) <> 0
         ConnectSymbol.Visible = ResourceReader.ReadInt32(5956) <> 0
+    End Sub
+
+    ''' <summary>
+    ''' The saved accounts, in their saved order: the account name as the item's text, the account
+    ''' itself (name, url, username, password) kept in the item's Tag.
+    ''' </summary>
+    Private Sub LoadAccounts()
+        If Not IO.File.Exists(SystemHelpers.DatabaseName) Then Return
+        For Each account As JObject In JArray.Parse(IO.File.ReadAllText(SystemHelpers.DatabaseName))
+            ItemListView.Items.Add(New ListViewItem(CStr(account("name"))) With {.Tag = account})
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Adds the new account to the list (in item, or a new item when item is Nothing) and saves.
+    ''' </summary>
+    Private Function StartLogin(accountName As String, serverUrl As String, userName As String, password As String, item As ListViewItem) As ListViewItem
+        item = If(item, New ListViewItem(accountName))
+        item.Tag = New JObject From {{"name", accountName}, {"url", serverUrl}, {"username", userName}, {"password", password}}
+        ItemListView.Items.Add(item)
+        SaveAccountOrder()
+        Return item
+    End Function
+
+    Private Sub SaveAccountOrder()
+        Dim accounts As New JArray(ItemListView.Items.Cast(Of ListViewItem)().Select(Function(item) item.Tag))
+        IO.File.WriteAllText(SystemHelpers.DatabaseName, accounts.ToString())
+    End Sub
+
+    Private Sub OnLoginWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles LoginWorker.DoWork
+        Dim account As JObject = CType(Invoke(New Func(Of Object)(Function() ItemListView.SelectedItems(0).Tag)), JObject)
+        Dim address As String = CStr(account("url")).TrimEnd("/"c) & "/player_api.php?username=" & Uri.EscapeDataString(CStr(account("username"))) & "&password=" & Uri.EscapeDataString(CStr(account("password")))
+        Using client As New Net.WebClient()
+            e.Result = JObject.Parse(client.DownloadString(address))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A log-in answer with auth 1 opens the main window, this one hidden until it closes; a
+    ''' refusal or an error goes to the status bar.
+    ''' </summary>
+    Private Sub OnLoginCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles LoginWorker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            ReportStatus(e.Error.Message)
+        ElseIf CInt(e.Result("user_info")("auth")) = 1 Then
+            Dim main As New frm_Main(CType(e.Result, JObject))
+            AddHandler main.FormClosed, Sub() Show()
+            Hide()
+            main.Show()
+        Else
+            ReportStatus(e.Result("user_info").ToString(Newtonsoft.Json.Formatting.None))
+        End If
     End Sub
 End Class

@@ -19,7 +19,7 @@ Partial Public Class frm_Main
         _isFormReady = ResourceReader.ReadInt32(9644) <> 0
     End Sub
 
-    Private Sub OnPlayButtonClick(sender As Object, e As EventArgs)
+    Private Sub OnPlayButtonClick(sender As Object, e As EventArgs) Handles PlayButton.Click
         ' The branch keys off PlayButton checked against the same string that the Else branch and
         ' ResetPlaybackControls assign to PlayButton. That assigned value is the toggle state, so
         ' keep all three places in step or the button stops switching between play and pause.
@@ -34,7 +34,7 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub LoadAudioTracks(sender As Object, e As EventArgs)
+    Private Sub LoadAudioTracks(sender As Object, e As EventArgs) Handles AudioTracksComboBox.SelectedIndexChanged
         If Not _audioTracksLoaded Then
             ' The player's track list is copied with ToList before it goes to the combo box, so
             ' the box gets a snapshot. Later track changes in the player need another load.
@@ -42,20 +42,20 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub LoadSubtitleTracks(sender As Object, e As EventArgs)
+    Private Sub LoadSubtitleTracks(sender As Object, e As EventArgs) Handles SubtitleTracksComboBox.SelectedIndexChanged
         If Not _isAckReceived Then
             SharedHolder059.Invoke(AzureMeadowHolder.Invoke(VideoPlayer), InstanceHolder0032.Invoke(SharedHolder064.Invoke(AzureMeadowHolder.Invoke(VideoPlayer)).ToList(), InstanceHolderThirteen.Invoke(SubtitleTracksComboBox)))
         End If
     End Sub
 
-    Private Sub OnPlayerMouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub OnPlayerMouseDown(sender As Object, e As MouseEventArgs) Handles VideoPlayer.MouseDown
         ShowControls()
         ' A press on the player swaps the play button image; ResetPlayButtonImage sets a different
         ' one.
         InstanceHolder0492.Invoke(PlayButton, SingletonHolder075.Run())
     End Sub
 
-    Private Sub OnLengthChanged(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerLengthChangedEventArgs)
+    Private Sub OnLengthChanged(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerLengthChangedEventArgs) Handles VideoPlayer.LengthChanged
         ' OnLengthChanged, OnPlaybackToggleClick and UpdateTimeDisplay all gate on this same call
         ' over _apiEndpoint, so change them together.
         If SingletonHolder054.Run(_apiEndpoint, EmbeddedStringReader.ReadString(22972), ResourceReader.ReadInt32(9752) <> 0) <> ResourceReader.ReadInt32(9756) Then
@@ -65,7 +65,7 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub OnPlaybackToggleClick(sender As Object, e As MouseEventArgs)
+    Private Sub OnPlaybackToggleClick(sender As Object, e As MouseEventArgs) Handles SeekTrack.MouseUp
         _isPlaying = ResourceReader.ReadInt32(9760) <> 0
         ' When this matches, the bar is reset instead of seeking, so the player position is left
         ' as it was.
@@ -78,7 +78,7 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub UpdateTimeDisplay(sender As Object, e As EventArgs)
+    Private Sub UpdateTimeDisplay(sender As Object, e As EventArgs) Handles UpdateTimer.Tick
         If SingletonHolder054.Run(_apiEndpoint, EmbeddedStringReader.ReadString(22972), ResourceReader.ReadInt32(9776) <> 0) <> ResourceReader.ReadInt32(9780) Then
             Dim label As DevComponents.DotNetBar.LabelX = TimeLabel
             Dim prefix As String = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(24146))
@@ -89,100 +89,100 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub OnPlayerMouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub OnPlayerMouseUp(sender As Object, e As MouseEventArgs) Handles VideoPlayer.MouseUp
         HandlePlayerMouseUp()
     End Sub
 
-    Private Sub OnMuteChanged(sender As Object, e As EventArgs)
+    Private Sub OnMuteChanged(sender As Object, e As EventArgs) Handles SoundOffRadialButton.Click
         InstanceHolder079.Invoke(AzurePebbleHolder.Invoke(VideoPlayer), ResourceReader.ReadInt32(9916) <> 0)
         SingletonHolder070.Invoke(StateSymbol, SingletonHolder1102.Run(ResourceReader.ReadInt32(9920)))
     End Sub
 
-    Private Sub OnRepeatChanged(sender As Object, e As EventArgs)
+    Private Sub OnRepeatChanged(sender As Object, e As EventArgs) Handles SoundOnRadialButton.Click
         InstanceHolder079.Invoke(AzurePebbleHolder.Invoke(VideoPlayer), ResourceReader.ReadInt32(9924) <> 0)
         SingletonHolder070.Invoke(StateSymbol, SingletonHolder1102.Run(ResourceReader.ReadInt32(9928)))
     End Sub
 
-    Private Sub PlayMedia(sender As Object, e As EventArgs)
+    Private Sub PlayMedia(sender As Object, e As EventArgs) Handles PlayRadialButton.Click
         SharedHolder032.Invoke(VideoPlayer)
     End Sub
 
-    Private Sub PauseMedia(sender As Object, e As EventArgs)
+    Private Sub PauseMedia(sender As Object, e As EventArgs) Handles PauseRadialButton.Click
         SharedHolder088.Invoke(VideoPlayer)
     End Sub
 
-    Private Sub StopMedia(sender As Object, e As EventArgs)
+    Private Sub StopMedia(sender As Object, e As EventArgs) Handles StopRadialButton.Click
         InstanceHolder088.Invoke(VideoPlayer)
     End Sub
 
-    Private Sub ShowOpenDialog(sender As Object, e As EventArgs)
+    Private Sub ShowOpenDialog(sender As Object, e As EventArgs) Handles SettingsRadialButton.Click
         Dim result As DialogResult = SharedHolder134.Invoke(DialogHolder.Instance.OpenDialog)
     End Sub
 
-    Private Sub OnMediaStopped(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerStoppedEventArgs)
+    Private Sub OnMediaStopped(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerStoppedEventArgs) Handles VideoPlayer.Stopped
         ResetPlaybackControls()
     End Sub
 
-    Private Sub OnMediaEncounteredError(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerEncounteredErrorEventArgs)
+    Private Sub OnMediaEncounteredError(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerEncounteredErrorEventArgs) Handles VideoPlayer.EncounteredError
         ResetPlaybackControls()
     End Sub
 
-    Private Sub OnMediaEndReached(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerEndReachedEventArgs)
+    Private Sub OnMediaEndReached(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerEndReachedEventArgs) Handles VideoPlayer.EndReached
         ResetPlaybackControls()
     End Sub
 
-    Private Sub OnPlayerLeave(sender As Object, e As EventArgs)
+    Private Sub OnPlayerLeave(sender As Object, e As EventArgs) Handles VideoPlayer.MouseLeave
         HideControls()
     End Sub
 
-    Private Sub OnPanelMouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub OnPanelMouseMove(sender As Object, e As MouseEventArgs) Handles RightPanel.MouseMove
         ShowControls()
     End Sub
 
-    Private Sub OnOverlayMouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub OnOverlayMouseMove(sender As Object, e As MouseEventArgs) Handles StreamStatusPanel.MouseMove
         ShowControls()
     End Sub
 
-    Private Sub OnLabelMouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub OnLabelMouseMove(sender As Object, e As MouseEventArgs) Handles InfoLabel.MouseMove
         ShowControls()
     End Sub
 
-    Private Sub OnSymbolMouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub OnSymbolMouseMove(sender As Object, e As MouseEventArgs) Handles StreamStatusSymbol.MouseMove
         ShowControls()
     End Sub
 
-    Private Sub OnBarMouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub OnBarMouseMove(sender As Object, e As MouseEventArgs) Handles RibbonPanel.MouseMove
         ShowControls()
     End Sub
 
-    Private Sub OnVideoMouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub OnVideoMouseMove(sender As Object, e As MouseEventArgs) Handles VideoPlayer.MouseMove
         ShowControls()
     End Sub
 
-    Private Sub ResetPlayButtonImage(sender As Object, e As EventArgs)
+    Private Sub ResetPlayButtonImage(sender As Object, e As EventArgs) Handles PlayButton.MouseLeave
         InstanceHolder0492.Invoke(PlayButton, InstanceHolder125.Run())
     End Sub
 
-    Private Sub OnMouseStateChanged(sender As Object, e As MouseEventArgs)
+    Private Sub OnMouseStateChanged(sender As Object, e As MouseEventArgs) Handles SeekTrack.MouseDown
         _isPlaying = ResourceReader.ReadInt32(9932) <> 0
     End Sub
 
-    Private Sub OnMediaOpening(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerOpeningEventArgs)
+    Private Sub OnMediaOpening(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerOpeningEventArgs) Handles VideoPlayer.Opening
         _isFormReady = ResourceReader.ReadInt32(9972) <> 0
         InstanceHolder0682.Invoke(StatusText, SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(24151)))
     End Sub
 
-    Private Sub OnLibDirectoryNeeded(sender As Object, e As Vlc.DotNet.Forms.VlcLibDirectoryNeededEventArgs)
+    Private Sub OnLibDirectoryNeeded(sender As Object, e As Vlc.DotNet.Forms.VlcLibDirectoryNeededEventArgs) Handles VideoPlayer.VlcLibDirectoryNeeded
         ' Supplies the native library folder through the event args, which the player needs before
         ' it can start.
         SingletonHolder031.Invoke(e, InstanceHolder1242.Run(InstanceHolder0582.Run()))
     End Sub
 
-    Private Sub OnVideoPanelResize(sender As Object, e As EventArgs)
+    Private Sub OnVideoPanelResize(sender As Object, e As EventArgs) Handles RightPanel.Resize
         UpdateVideoLayout()
     End Sub
 
-    Private Sub OnVideoPanelMouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub OnVideoPanelMouseDown(sender As Object, e As MouseEventArgs) Handles RightPanel.MouseDown
         UpdateVideoLayout()
     End Sub
 
@@ -222,6 +222,136 @@ Partial Public Class frm_Main
             _savedPosition = ResourceReader.ReadInt32(10036)
             JadeLanternHolder.Invoke(RibbonPanel, ResourceReader.ReadInt32(10040) <> 0)
             SingletonHolder116.Invoke(UpdateTimer2)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The main window for the log-in answer that the sign-in window hands on.
+    ''' </summary>
+    Public Sub New(accountJson As JObject)
+        Me.New()
+        _accountJson = accountJson
+    End Sub
+
+    Private Sub HandlePlayerMouseUp()
+        ResetPlayButtonImage(Me, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the stream status panel centred over the video panel.
+    ''' </summary>
+    Private Sub UpdateVideoLayout()
+        StreamStatusPanel.Location = New Point((RightPanel.ClientSize.Width - StreamStatusPanel.Width) \ 2, (RightPanel.ClientSize.Height - StreamStatusPanel.Height) \ 2)
+    End Sub
+
+    ''' <summary>
+    ''' The server's root address from the answer's server_info, e.g. "http://host:80/".
+    ''' </summary>
+    Private Function ServerRoot() As String
+        Dim server As JToken = _accountJson("server_info")
+        Return String.Format("{0}://{1}:{2}/", server("server_protocol"), server("url"), server("port"))
+    End Function
+
+    Private Function UserPath() As String
+        Dim user As JToken = _accountJson("user_info")
+        Return Uri.EscapeDataString(CStr(user("username"))) & "/" & Uri.EscapeDataString(CStr(user("password")))
+    End Function
+
+    Private Function CallApi(Of T)(ByVal action As String) As List(Of T)
+        Dim user As JToken = _accountJson("user_info")
+        Dim address As String = ServerRoot() & "player_api.php?username=" & Uri.EscapeDataString(CStr(user("username"))) & "&password=" & Uri.EscapeDataString(CStr(user("password"))) & "&action=" & action
+        Using client As New Net.WebClient()
+            Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of T))(client.DownloadString(address))
+        End Using
+    End Function
+
+    Private Sub OnMainLoad(sender As Object, e As EventArgs) Handles Me.Load
+        For Each field As JProperty In _accountJson("user_info")
+            Dim value As String = field.Value.ToString()
+            If field.Name = "exp_date" OrElse field.Name = "created_at" Then
+                value = SystemHelpers.ToDate(value).ToString()
+            End If
+            ChannelList.Items.Add(New ListViewItem({field.Name, value}))
+        Next
+        UpdateVideoLayout()
+        TrySetStatusText("Loading categories")
+        MainWorker.RunWorkerAsync()
+    End Sub
+
+    Private Sub OnMainWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles MainWorker.DoWork
+        Dim live As List(Of dictionary_Live_Categories) = CallApi(Of dictionary_Live_Categories)("get_live_categories")
+        Dim vod As List(Of dictionary_VOD_Categories) = CallApi(Of dictionary_VOD_Categories)("get_vod_categories")
+        e.Result = live.Select(Function(category) New ListViewItem(category.category_name) With {.Tag = category}).Concat(
+            vod.Select(Function(category) New ListViewItem(category.category_name) With {.Tag = category})).ToArray()
+    End Sub
+
+    Private Sub OnCategorySelected(sender As Object, e As ListViewItemSelectionChangedEventArgs) Handles MainListView.ItemSelectionChanged
+        If e.IsSelected AndAlso Not LoadWorker.IsBusy Then
+            TrySetStatusText("Loading " & e.Item.Text)
+            LoadWorker.RunWorkerAsync(e.Item.Tag)
+        End If
+    End Sub
+
+    Private Sub OnLoadWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles LoadWorker.DoWork
+        If TypeOf e.Argument Is dictionary_Live_Categories Then
+            e.Result = CallApi(Of dictionary_Live_Streams)("get_live_streams&category_id=" & e.Argument.category_id).Select(Function(stream) New ListViewItem(stream.name) With {.Tag = stream}).ToArray()
+        Else
+            e.Result = CallApi(Of dictionary_VOD_Streams)("get_vod_streams&category_id=" & e.Argument.category_id).Select(Function(stream) New ListViewItem(stream.name) With {.Tag = stream}).ToArray()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Lists what a worker loaded: categories in MainListView, a category's streams in
+    ''' SecondaryListView.
+    ''' </summary>
+    Private Sub OnListLoaded(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles MainWorker.RunWorkerCompleted, LoadWorker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            TrySetStatusText(e.Error.Message)
+            Return
+        End If
+        Dim list As ListView = If(sender Is MainWorker, MainListView, SecondaryListView)
+        list.Items.Clear()
+        list.Items.AddRange(CType(e.Result, ListViewItem()))
+        TrySetStatusText(list.Items.Count & " entries")
+    End Sub
+
+    ''' <summary>
+    ''' Plays the activated stream: {protocol}://{url}:{port}/{live|movie}/{user}/{pass}/{id}.{ext},
+    ''' with the saved network cache when there is one.
+    ''' </summary>
+    Private Sub PlayStream(sender As Object, e As EventArgs) Handles SecondaryListView.ItemActivate
+        Dim stream As Object = SecondaryListView.SelectedItems(0).Tag
+        Dim extension As String = "ts"
+        _apiEndpoint = "live"
+        If TypeOf stream Is dictionary_VOD_Streams Then
+            _apiEndpoint = "movie"
+            extension = stream.container_extension
+        End If
+        Dim address As String = ServerRoot() & _apiEndpoint & "/" & UserPath() & "/" & stream.stream_id & "." & extension
+        InfoLabel.Text = stream.name
+        If SystemHelpers.LogFileName = "" Then
+            VideoPlayer.Play(address)
+        Else
+            VideoPlayer.Play(address, ":network-caching=" & SystemHelpers.LogFileName)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Lists the player's audio and subtitle tracks, in the player's order, in the two combos.
+    ''' </summary>
+    Private Sub OnMediaPlaying(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerPlayingEventArgs) Handles VideoPlayer.Playing
+        AudioTracksComboBox.Items.Clear()
+        AudioTracksComboBox.Items.AddRange(VideoPlayer.Audio.Tracks.All.ToArray())
+        SubtitleTracksComboBox.Items.Clear()
+        SubtitleTracksComboBox.Items.AddRange(VideoPlayer.SubTitles.All.ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' The seek bar follows the player's time unless the user holds it.
+    ''' </summary>
+    Private Sub OnTimeChanged(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerTimeChangedEventArgs) Handles VideoPlayer.TimeChanged
+        If Not _isPlaying Then
+            SeekTrack.Value = CInt(Math.Min(e.NewTime, SeekTrack.Maximum))
         End If
     End Sub
 

@@ -28,4 +28,234 @@ Partial Class frm_Main
     Friend WithEvents UpdateTimer2 As System.Windows.Forms.Timer
     Friend WithEvents InfoLabel As DevComponents.DotNetBar.LabelX
     Friend WithEvents StatusText As System.Windows.Forms.Label
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Me.LeftPanel = New System.Windows.Forms.Panel()
+        Me.MainListView = New ComponentOwl.BetterListView.BetterListView()
+        Me.PrimaryColumnHeader = New ComponentOwl.BetterListView.BetterListViewColumnHeader()
+        Me.SecondaryListView = New ComponentOwl.BetterListView.BetterListView()
+        Me.SecondaryColumnHeader = New ComponentOwl.BetterListView.BetterListViewColumnHeader()
+        Me.ChannelList = New ComponentOwl.BetterListView.BetterListView()
+        Me.RightPanel = New System.Windows.Forms.Panel()
+        Me.VideoPlayer = New Vlc.DotNet.Forms.VlcControl()
+        Me.AudioTrackPanel = New System.Windows.Forms.Panel()
+        Me.InfoLabel = New DevComponents.DotNetBar.LabelX()
+        Me.AudioTracksComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.SubtitleTracksComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.RibbonPanel = New DevComponents.DotNetBar.Ribbon.RibbonClientPanel()
+        Me.PlayButton = New DevComponents.DotNetBar.ButtonX()
+        Me.SeekTrack = New Winamp.Components.WinampTrackBar()
+        Me.TimeLabel = New DevComponents.DotNetBar.LabelX()
+        Me.StateSymbol = New DevComponents.DotNetBar.Controls.SymbolBox()
+        Me.ApplicationRadialMenu = New DevComponents.DotNetBar.RadialMenu()
+        Me.PlayRadialButton = New DevComponents.DotNetBar.RadialMenuItem()
+        Me.PauseRadialButton = New DevComponents.DotNetBar.RadialMenuItem()
+        Me.StopRadialButton = New DevComponents.DotNetBar.RadialMenuItem()
+        Me.SoundOnRadialButton = New DevComponents.DotNetBar.RadialMenuItem()
+        Me.SoundOffRadialButton = New DevComponents.DotNetBar.RadialMenuItem()
+        Me.SettingsRadialButton = New DevComponents.DotNetBar.RadialMenuItem()
+        Me.StreamStatusPanel = New System.Windows.Forms.Panel()
+        Me.StreamStatusSymbol = New DevComponents.DotNetBar.Controls.SymbolBox()
+        Me.StreamPerformanceLabel = New System.Windows.Forms.Label()
+        Me.StreamStatusProgressBar = New DevComponents.DotNetBar.Controls.ProgressBarX()
+        Me.StatusText = New System.Windows.Forms.Label()
+        Me.StreamDetailsLabel = New DevComponents.DotNetBar.LabelX()
+        Me.StatusBar = New DevComponents.DotNetBar.Metro.MetroStatusBar()
+        Me.StatusLabel = New DevComponents.DotNetBar.LabelItem()
+        Me.MainWorker = New System.ComponentModel.BackgroundWorker()
+        Me.LoadWorker = New System.ComponentModel.BackgroundWorker()
+        Me.UpdateTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.UpdateTimer2 = New System.Windows.Forms.Timer(Me._components)
+        Me.LeftPanel.SuspendLayout()
+        Me.RightPanel.SuspendLayout()
+        Me.AudioTrackPanel.SuspendLayout()
+        Me.RibbonPanel.SuspendLayout()
+        Me.StreamStatusPanel.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'LeftPanel
+        '
+        Me.LeftPanel.Controls.Add(Me.SecondaryListView)
+        Me.LeftPanel.Controls.Add(Me.MainListView)
+        Me.LeftPanel.Controls.Add(Me.ChannelList)
+        Me.LeftPanel.Dock = System.Windows.Forms.DockStyle.Left
+        Me.LeftPanel.Name = "LeftPanel"
+        Me.LeftPanel.Size = New System.Drawing.Size(300, 600)
+        '
+        'MainListView
+        '
+        Me.MainListView.Columns.Add(Me.PrimaryColumnHeader)
+        Me.MainListView.Dock = System.Windows.Forms.DockStyle.Top
+        Me.MainListView.Name = "MainListView"
+        Me.MainListView.Size = New System.Drawing.Size(300, 200)
+        Me.PrimaryColumnHeader.Width = 280
+        '
+        'SecondaryListView
+        '
+        Me.SecondaryListView.Columns.Add(Me.SecondaryColumnHeader)
+        Me.SecondaryListView.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SecondaryListView.Name = "SecondaryListView"
+        Me.SecondaryColumnHeader.Width = 280
+        '
+        'ChannelList
+        '
+        Me.ChannelList.Columns.Add("", 110)
+        Me.ChannelList.Columns.Add("", 170)
+        Me.ChannelList.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.ChannelList.Name = "ChannelList"
+        Me.ChannelList.Size = New System.Drawing.Size(300, 190)
+        '
+        'RightPanel
+        '
+        Me.RightPanel.BackColor = System.Drawing.Color.Black
+        Me.RightPanel.Controls.Add(Me.StreamStatusPanel)
+        Me.RightPanel.Controls.Add(Me.VideoPlayer)
+        Me.RightPanel.Controls.Add(Me.RibbonPanel)
+        Me.RightPanel.Controls.Add(Me.AudioTrackPanel)
+        Me.RightPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.RightPanel.Name = "RightPanel"
+        '
+        'VideoPlayer
+        '
+        Me.VideoPlayer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.VideoPlayer.Name = "VideoPlayer"
+        '
+        'AudioTrackPanel
+        '
+        Me.AudioTrackPanel.BackColor = System.Drawing.Color.White
+        Me.AudioTrackPanel.Controls.Add(Me.InfoLabel)
+        Me.AudioTrackPanel.Controls.Add(Me.AudioTracksComboBox)
+        Me.AudioTrackPanel.Controls.Add(Me.SubtitleTracksComboBox)
+        Me.AudioTrackPanel.Dock = System.Windows.Forms.DockStyle.Top
+        Me.AudioTrackPanel.Name = "AudioTrackPanel"
+        Me.AudioTrackPanel.Size = New System.Drawing.Size(600, 30)
+        '
+        'InfoLabel
+        '
+        Me.InfoLabel.Location = New System.Drawing.Point(6, 4)
+        Me.InfoLabel.Name = "InfoLabel"
+        Me.InfoLabel.Size = New System.Drawing.Size(220, 22)
+        '
+        'AudioTracksComboBox
+        '
+        Me.AudioTracksComboBox.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
+        Me.AudioTracksComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.AudioTracksComboBox.Location = New System.Drawing.Point(232, 4)
+        Me.AudioTracksComboBox.Name = "AudioTracksComboBox"
+        Me.AudioTracksComboBox.Size = New System.Drawing.Size(180, 22)
+        '
+        'SubtitleTracksComboBox
+        '
+        Me.SubtitleTracksComboBox.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
+        Me.SubtitleTracksComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.SubtitleTracksComboBox.Location = New System.Drawing.Point(416, 4)
+        Me.SubtitleTracksComboBox.Name = "SubtitleTracksComboBox"
+        Me.SubtitleTracksComboBox.Size = New System.Drawing.Size(180, 22)
+        '
+        'RibbonPanel
+        '
+        Me.RibbonPanel.BackColor = System.Drawing.Color.White
+        Me.RibbonPanel.Controls.Add(Me.PlayButton)
+        Me.RibbonPanel.Controls.Add(Me.SeekTrack)
+        Me.RibbonPanel.Controls.Add(Me.TimeLabel)
+        Me.RibbonPanel.Controls.Add(Me.StateSymbol)
+        Me.RibbonPanel.Controls.Add(Me.ApplicationRadialMenu)
+        Me.RibbonPanel.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.RibbonPanel.Name = "RibbonPanel"
+        Me.RibbonPanel.Size = New System.Drawing.Size(600, 44)
+        '
+        'PlayButton
+        '
+        Me.PlayButton.Location = New System.Drawing.Point(4, 4)
+        Me.PlayButton.Name = "PlayButton"
+        Me.PlayButton.Size = New System.Drawing.Size(40, 36)
+        '
+        'SeekTrack
+        '
+        Me.SeekTrack.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
+        Me.SeekTrack.Location = New System.Drawing.Point(48, 4)
+        Me.SeekTrack.Name = "SeekTrack"
+        Me.SeekTrack.Size = New System.Drawing.Size(340, 36)
+        '
+        'TimeLabel
+        '
+        Me.TimeLabel.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
+        Me.TimeLabel.Location = New System.Drawing.Point(392, 10)
+        Me.TimeLabel.Name = "TimeLabel"
+        Me.TimeLabel.Size = New System.Drawing.Size(130, 22)
+        '
+        'StateSymbol
+        '
+        Me.StateSymbol.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
+        Me.StateSymbol.Location = New System.Drawing.Point(526, 8)
+        Me.StateSymbol.Name = "StateSymbol"
+        Me.StateSymbol.Size = New System.Drawing.Size(28, 28)
+        '
+        'ApplicationRadialMenu
+        '
+        Me.ApplicationRadialMenu.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
+        Me.ApplicationRadialMenu.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.PlayRadialButton, Me.PauseRadialButton, Me.StopRadialButton, Me.SoundOnRadialButton, Me.SoundOffRadialButton, Me.SettingsRadialButton})
+        Me.ApplicationRadialMenu.Location = New System.Drawing.Point(558, 4)
+        Me.ApplicationRadialMenu.Name = "ApplicationRadialMenu"
+        Me.ApplicationRadialMenu.Size = New System.Drawing.Size(36, 36)
+        Me.PlayRadialButton.Text = "Play"
+        Me.PauseRadialButton.Text = "Pause"
+        Me.StopRadialButton.Text = "Stop"
+        Me.SoundOnRadialButton.Text = "Sound on"
+        Me.SoundOffRadialButton.Text = "Sound off"
+        Me.SettingsRadialButton.Text = "Settings"
+        '
+        'StreamStatusPanel
+        '
+        Me.StreamStatusPanel.BackColor = System.Drawing.Color.White
+        Me.StreamStatusPanel.Controls.Add(Me.StreamStatusSymbol)
+        Me.StreamStatusPanel.Controls.Add(Me.StreamPerformanceLabel)
+        Me.StreamStatusPanel.Controls.Add(Me.StreamStatusProgressBar)
+        Me.StreamStatusPanel.Controls.Add(Me.StatusText)
+        Me.StreamStatusPanel.Controls.Add(Me.StreamDetailsLabel)
+        Me.StreamStatusPanel.Name = "StreamStatusPanel"
+        Me.StreamStatusPanel.Size = New System.Drawing.Size(240, 130)
+        Me.StreamStatusSymbol.Location = New System.Drawing.Point(104, 4)
+        Me.StreamStatusSymbol.Size = New System.Drawing.Size(32, 32)
+        Me.StreamPerformanceLabel.Location = New System.Drawing.Point(8, 40)
+        Me.StreamPerformanceLabel.Size = New System.Drawing.Size(224, 20)
+        Me.StreamStatusProgressBar.Location = New System.Drawing.Point(8, 62)
+        Me.StreamStatusProgressBar.Size = New System.Drawing.Size(224, 10)
+        Me.StatusText.Location = New System.Drawing.Point(8, 76)
+        Me.StatusText.Size = New System.Drawing.Size(224, 20)
+        Me.StreamDetailsLabel.Location = New System.Drawing.Point(8, 100)
+        Me.StreamDetailsLabel.Size = New System.Drawing.Size(224, 22)
+        '
+        'StatusBar
+        '
+        Me.StatusBar.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.StatusBar.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.StatusLabel})
+        Me.StatusBar.Name = "StatusBar"
+        Me.StatusBar.Size = New System.Drawing.Size(1000, 22)
+        Me.StatusLabel.Name = "StatusLabel"
+        '
+        'UpdateTimer
+        '
+        Me.UpdateTimer.Enabled = True
+        Me.UpdateTimer.Interval = 1000
+        '
+        'frm_Main
+        '
+        Me.ClientSize = New System.Drawing.Size(1000, 622)
+        Me.Controls.Add(Me.RightPanel)
+        Me.Controls.Add(Me.LeftPanel)
+        Me.Controls.Add(Me.StatusBar)
+        Me.Name = "frm_Main"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "IPTV Player"
+        Me.LeftPanel.ResumeLayout(False)
+        Me.RightPanel.ResumeLayout(False)
+        Me.AudioTrackPanel.ResumeLayout(False)
+        Me.RibbonPanel.ResumeLayout(False)
+        Me.StreamStatusPanel.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
 End Class

@@ -38,4 +38,11 @@ Public Class frm_Settings
         End If
     End Sub
 
+    Private Sub frm_Settings_Load(sender As System.Object, e As System.EventArgs)
+        ' The saved cache is in milliseconds; the slider shows seconds.
+        If SystemHelpers.LogFileName <> "" Then
+            Me._sd_Cache.Value = CInt(SystemHelpers.LogFileName) \ 1000
+        End If
+    End Sub
+
 End Class

@@ -67,11 +67,26 @@ Module SystemHelpers
     Private Declare Unicode Function GetPrivateProfileString Lib "kernel32.dll" (ByVal section As String, ByVal key As String, ByVal defaultValue As String, ByVal returnedString As System.Text.StringBuilder, ByVal size As Integer, ByVal fileName As String) As Integer
     Private Declare Unicode Function WritePrivateProfileString Lib "kernel32.dll" (ByVal section As String, ByVal key As String, ByVal value As String, ByVal fileName As String) As Long
 
+    ''' <summary>
+    ''' The caption and the saved cache (ms, written by the settings window; empty when none).
+    ''' </summary>
+    Public Sub Initialize()
+        DefaultCaption = WindowsIPTVPlayer.My.Application.Info.Title
+        LogFileName = ReadIniValue(SettingsFolder & "", "", "")
+    End Sub
+    ''' <summary>
+    ''' Makes the folder for the accounts file under UserDataFolder; DatabaseName is that file.
+    ''' </summary>
+    Public Sub Prepare()
+        Dim folder As String = System.IO.Directory.CreateDirectory(System.IO.Path.Combine(UserDataFolder, WindowsIPTVPlayer.My.Application.Info.ProductName)).FullName
+        DatabaseName = System.IO.Path.Combine(folder, "accounts.json")
+    End Sub
+
     Public Function ReadIniValue(ByVal filePath As String, ByVal section As String, ByVal key As String) As String
         ' A 255-character buffer caps each value; longer values come back truncated, and a missing
-        ' key or section gives an empty string because no default is passed.
+        ' key or section gives an empty string, the default passed.
         Dim result As Integer, buffer As New System.Text.StringBuilder(255)
-        result = GetPrivateProfileString(section, key, Nothing, buffer, buffer.Capacity, filePath)
+        result = GetPrivateProfileString(section, key, "", buffer, buffer.Capacity, filePath)
         Return buffer.ToString()
     End Function
     Public Function WriteIniValue(ByVal filePath As String, ByVal section As String, ByVal key As String, Optional ByVal value As String = "") As String
@@ -115,7 +130,7 @@ Module SystemHelpers
         ' CDbl throws InvalidCastException when unixTime is not numeric.
         Dim result As Date = DateAdd(DateInterval.Second, CDbl(unixTime), #1/1/1970#)
         If result.IsDaylightSavingTime() Then
-            result = DateAdd(DateInterval.Minute, 60 * 60, result)
+            result = DateAdd(DateInterval.Minute, 60, result)
         End If
         Return result
     End Function

@@ -1,0 +1,5 @@
+Module Start
+    Sub Main()
+        Application.Run(My.Forms.frm_Login)
+    End Sub
+End Module
