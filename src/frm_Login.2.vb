@@ -136,13 +136,16 @@ Partial Class frm_Login
     Private Sub OnLoginCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles LoginWorker.RunWorkerCompleted
         If e.Error IsNot Nothing Then
             ReportStatus(e.Error.Message)
-        ElseIf CInt(e.Result("user_info")("auth")) = 1 Then
-            Dim main As New frm_Main(CType(e.Result, JObject))
+            Return
+        End If
+        Dim answer As JObject = CType(e.Result, JObject)
+        If CInt(answer("user_info")("auth")) = 1 Then
+            Dim main As New frm_Main(answer)
             AddHandler main.FormClosed, Sub() Show()
             Hide()
             main.Show()
         Else
-            ReportStatus(e.Result("user_info").ToString(Newtonsoft.Json.Formatting.None))
+            ReportStatus(answer("user_info").ToString(Newtonsoft.Json.Formatting.None))
         End If
     End Sub
 End Class

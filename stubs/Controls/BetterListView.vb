@@ -1,16 +1,16 @@
 ' Stand-in for the commercial ComponentOwl Better ListView control: a WinForms ListView with just
 ' the members this project uses, and drag-and-drop item reordering.
+Imports System.ComponentModel
+
 Namespace ComponentOwl.BetterListView
     Public Enum BetterListViewHideSelectionMode : KeepSelection : End Enum
     Public Enum BetterListViewScrollBarDisplayMode : AlwaysShowing : End Enum
     Public Enum BetterListViewItemReorderMode : Disabled : Enabled : End Enum
-
     Public Class BetterListViewColumnHeader : Inherits ColumnHeader : End Class
 
     Public Class BetterListViewItemReorderEventArgs
         Inherits EventArgs
-        Public ReadOnly Property Item As ListViewItem
-        Public ReadOnly Property NewIndex As Integer
+        Public ReadOnly Item As ListViewItem, NewIndex As Integer
         Public Sub New(item As ListViewItem, newIndex As Integer)
             Me.Item = item
             Me.NewIndex = newIndex
@@ -19,19 +19,11 @@ Namespace ComponentOwl.BetterListView
 
     Public Class BetterListView
         Inherits ListView
-        Implements ComponentModel.ISupportInitialize ' the designer brackets its setup with these
-        Public Sub BeginInit() Implements ComponentModel.ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ComponentModel.ISupportInitialize.EndInit
-        End Sub
+        Implements ISupportInitialize
         Public Property AllowDrag As Boolean
         Public Property ItemReorderMode As BetterListViewItemReorderMode
-        Public Property BackgroundImageAlignment As ContentAlignment
-        Public Property BackgroundImageOpacity As Byte
-        Public Property GridColor As Color
-        Public Property HideSelectionMode As BetterListViewHideSelectionMode
-        Public Property ScrollBarDisplayMode As BetterListViewScrollBarDisplayMode
-        ' Raised after a dragged item was moved.
+        Public BackgroundImageAlignment As ContentAlignment, BackgroundImageOpacity As Byte, GridColor As Color
+        Public HideSelectionMode As BetterListViewHideSelectionMode, ScrollBarDisplayMode As BetterListViewScrollBarDisplayMode
         Public Event ItemReorder As EventHandler(Of BetterListViewItemReorderEventArgs)
 
         Public Sub New()
@@ -40,37 +32,41 @@ Namespace ComponentOwl.BetterListView
             HideSelection = False
             AllowDrop = True
         End Sub
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
-        ' A Details view without columns shows no text: give it one column and no header.
+        ' Without columns a Details view shows no text: give it one column and no header.
         Protected Overrides Sub CreateHandle()
             If Columns.Count = 0 Then
-                Columns.Add("", Math.Max(60, ClientSize.Width - SystemInformation.VerticalScrollBarWidth - 4))
+                Columns.Add("", Math.Max(60, Width - 25))
                 HeaderStyle = ColumnHeaderStyle.None
             End If
             MyBase.CreateHandle()
         End Sub
-
-        Private Function DraggedItem(e As DragEventArgs) As ListViewItem
-            If Not AllowDrag OrElse ItemReorderMode <> BetterListViewItemReorderMode.Enabled OrElse e.Data Is Nothing Then Return Nothing
-            Dim item As ListViewItem = TryCast(e.Data.GetData(GetType(ListViewItem)), ListViewItem)
-            Return If(item IsNot Nothing AndAlso item.ListView Is Me, item, Nothing)
-        End Function
 
         Protected Overrides Sub OnItemDrag(e As ItemDragEventArgs)
             MyBase.OnItemDrag(e)
             If AllowDrag AndAlso ItemReorderMode = BetterListViewItemReorderMode.Enabled Then DoDragDrop(e.Item, DragDropEffects.Move)
         End Sub
 
+        ' The item of this list that is dragged, if reordering is on.
+        Private Function Dragged(e As DragEventArgs) As ListViewItem
+            Dim item As ListViewItem = TryCast(e.Data?.GetData(GetType(ListViewItem)), ListViewItem)
+            Return If(AllowDrag AndAlso ItemReorderMode = BetterListViewItemReorderMode.Enabled AndAlso item?.ListView Is Me, item, Nothing)
+        End Function
+
         Protected Overrides Sub OnDragOver(drgevent As DragEventArgs)
             MyBase.OnDragOver(drgevent)
-            If DraggedItem(drgevent) IsNot Nothing Then drgevent.Effect = DragDropEffects.Move
+            If Dragged(drgevent) IsNot Nothing Then drgevent.Effect = DragDropEffects.Move
         End Sub
 
-        ' The item takes the index of the item under the drop point (given in screen coordinates);
-        ' a drop below the last item moves it to the end.
+        ' The item takes the index of the item at the drop point (X/Y are screen coordinates);
+        ' below the last item means the end.
         Protected Overrides Sub OnDragDrop(drgevent As DragEventArgs)
             MyBase.OnDragDrop(drgevent)
-            Dim item As ListViewItem = DraggedItem(drgevent)
+            Dim item As ListViewItem = Dragged(drgevent)
             If item Is Nothing Then Return
             Dim p As Point = PointToClient(New Point(drgevent.X, drgevent.Y))
             Dim target As ListViewItem = GetItemAt(p.X, p.Y)
@@ -78,8 +74,6 @@ Namespace ComponentOwl.BetterListView
             If index = item.Index Then Return
             item.Remove()
             Items.Insert(index, item)
-            item.Selected = True
-            item.Focused = True
             RaiseEvent ItemReorder(Me, New BetterListViewItemReorderEventArgs(item, index))
         End Sub
     End Class

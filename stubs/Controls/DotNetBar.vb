@@ -1,5 +1,5 @@
 ' Stand-in for the commercial DevComponents DotNetBar control suite: plain WinForms subclasses with
-' just the members this project uses (style objects and enums as far as the designers set them).
+' just the members this project uses; settings only the designers set are plain fields.
 Imports System.Collections.Generic
 
 Namespace DevComponents.DotNetBar
@@ -16,27 +16,17 @@ Namespace DevComponents.DotNetBar
     Public Enum eSliderLabelPosition : Top : End Enum
 
     Public Class ElementStyle
-        Public Property BackColor As Color
-        Public Property BackColor2 As Color
-        Public Property CornerType As eCornerType
-        Public Property [Class] As String
+        Public BackColor, BackColor2 As Color, CornerType As eCornerType, [Class] As String
     End Class
 
     Public Class StyleColor
-        Public Property Color As Color
-        Public Property ColorSchemePart As eColorSchemePart
+        Public Color As Color, ColorSchemePart As eColorSchemePart
     End Class
 
     Public Class ItemStyle
-        Public Property Alignment As StringAlignment
-        Public ReadOnly Property BackColor1 As New StyleColor
-        Public ReadOnly Property BackColor2 As New StyleColor
-        Public ReadOnly Property BorderColor As New StyleColor
-        Public ReadOnly Property ForeColor As New StyleColor
-        Public Property Border As eBorderType
-        Public Property BorderSide As eBorderSide
-        Public Property BorderWidth As Integer
-        Public Property GradientAngle As Integer
+        Public ReadOnly BackColor1, BackColor2, BorderColor, ForeColor As New StyleColor
+        Public Alignment As StringAlignment, Border As eBorderType, BorderSide As eBorderSide
+        Public BorderWidth, GradientAngle As Integer
     End Class
 
     ' Owner is the control showing the item.
@@ -48,9 +38,8 @@ Namespace DevComponents.DotNetBar
         Public Property Name As String
         Public Property Visible As Boolean = True
         Public Property Symbol As String
-        Public Property SymbolSet As eSymbolSet
-        Public Property SymbolSize As Single
         Public Property Checked As Boolean
+        Public SymbolSet As eSymbolSet, SymbolSize As Single
         Public Property Text As String
             Get
                 Return _text
@@ -76,33 +65,27 @@ Namespace DevComponents.DotNetBar
 
     Public Class ProgressBarItem
         Inherits BaseItem
-        Public ReadOnly Property BackStyle As New ElementStyle
-        Public Property ChunkGradientAngle As Single
-        Public Property ItemAlignment As eItemAlignment
-        Public Property MenuVisibility As eMenuVisibility
+        Public ReadOnly BackStyle As New ElementStyle
+        Public ChunkGradientAngle As Single, ItemAlignment As eItemAlignment, MenuVisibility As eMenuVisibility
     End Class
 
     Public Class ButtonItem
         Inherits BaseItem
-        Public Property ShowSubItems As Boolean
+        Public ShowSubItems As Boolean
     End Class
 
     Public Class RadialMenuItem : Inherits BaseItem : End Class
 
     Public Class PanelEx
         Inherits Panel
-        Public ReadOnly Property Style As New ItemStyle
-        Public Property CanvasColor As Color
-        Public Property ColorSchemeStyle As eDotNetBarStyle
-        Public Property DisabledBackColor As Color
-        ' Style.BackColor1 is the BackColor.
+        Public ReadOnly Style As New ItemStyle
+        Public CanvasColor, DisabledBackColor As Color, ColorSchemeStyle As eDotNetBarStyle
+        ' Style.BackColor1, once set, is the BackColor.
         Public Overrides Property BackColor As Color
             Get
-                If Style Is Nothing OrElse Style.BackColor1.Color.IsEmpty Then Return MyBase.BackColor
-                Return Style.BackColor1.Color
+                Return If(Style Is Nothing OrElse Style.BackColor1.Color.IsEmpty, MyBase.BackColor, Style.BackColor1.Color)
             End Get
             Set(value As Color)
-                If Style IsNot Nothing Then Style.BackColor1.Color = value
                 MyBase.BackColor = value
             End Set
         End Property
@@ -110,7 +93,7 @@ Namespace DevComponents.DotNetBar
 
     Public Class ExpandablePanel
         Inherits Panel
-        Public Property TitleText As String
+        Public TitleText As String
     End Class
 
     Public Class DockSite : Inherits Panel : End Class
@@ -119,27 +102,16 @@ Namespace DevComponents.DotNetBar
         Inherits Button
         Public ReadOnly Property SubItems As New List(Of BaseItem)
         Public Property Symbol As String
-        Public Property SymbolColor As Color
-        Public Property SymbolSet As eSymbolSet
-        Public Property SymbolSize As Single
-        Public Property ColorTable As eButtonColor
-        Public Property Style As eDotNetBarStyle
-        Public Property FocusCuesEnabled As Boolean
-        Public Property ShowSubItems As Boolean
-        Public Property SubItemsExpandWidth As Integer
-        Public Property TextAlignment As eButtonTextAlignment
-        Public Property TextColor As Color
-        Public Property DisabledImagesGrayScale As Boolean
+        Public SymbolColor, TextColor As Color, SymbolSet As eSymbolSet, SymbolSize As Single
+        Public ColorTable As eButtonColor, Style As eDotNetBarStyle, TextAlignment As eButtonTextAlignment
+        Public FocusCuesEnabled, ShowSubItems, DisabledImagesGrayScale As Boolean, SubItemsExpandWidth As Integer
     End Class
 
     Public Class LabelX
         Inherits Label
-        Public ReadOnly Property BackgroundStyle As New ElementStyle
-        Public Property Style As eDotNetBarStyle
+        Public ReadOnly BackgroundStyle As New ElementStyle
         Public Property Symbol As String
-        Public Property SymbolSet As eSymbolSet
-        Public Property SymbolSize As Single
-        Public Property TextAlignment As StringAlignment
+        Public Style As eDotNetBarStyle, SymbolSet As eSymbolSet, SymbolSize As Single, TextAlignment As StringAlignment
     End Class
 
     ' A click opens Items as its ContextMenuStrip.
@@ -152,9 +124,8 @@ Namespace DevComponents.DotNetBar
             If ContextMenuStrip Is Nothing Then ContextMenuStrip = New ContextMenuStrip
             ContextMenuStrip.Items.Clear()
             For Each it As BaseItem In Items
-                Dim item As BaseItem = it
                 Dim entry As New ToolStripMenuItem(it.Text) With {.Checked = it.Checked, .Visible = it.Visible}
-                AddHandler entry.Click, Sub() item.RaiseClick()
+                AddHandler entry.Click, Sub() it.RaiseClick()
                 ContextMenuStrip.Items.Add(entry)
             Next
             ContextMenuStrip.Show(Me, 0, Height)
@@ -170,11 +141,9 @@ Namespace DevComponents.DotNetBar.Metro
     ' Paints the texts of its visible LabelItems.
     Public Class MetroStatusBar
         Inherits Control
-        Public ReadOnly Property BackgroundStyle As New ElementStyle
+        Public ReadOnly BackgroundStyle As New ElementStyle
         Public ReadOnly Property Items As New List(Of BaseItem)
-        Public Property ContainerControlProcessDialogKey As Boolean
-        Public Property DragDropSupport As Boolean
-        Public Property LicenseKey As String ' only held
+        Public ContainerControlProcessDialogKey, DragDropSupport As Boolean, LicenseKey As String
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             If Not BackgroundStyle.BackColor.IsEmpty Then e.Graphics.Clear(BackgroundStyle.BackColor)
@@ -195,16 +164,13 @@ End Namespace
 Namespace DevComponents.DotNetBar.Controls
     Public Class TextBoxX
         Inherits TextBox
-        Public ReadOnly Property Border As New ElementStyle
-        Public Property DisabledBackColor As Color
-        Public Property DisabledForeColor As Color
-        Public Property PreventEnterBeep As Boolean
-        Public Property WatermarkColor As Color
+        Public ReadOnly Border As New ElementStyle
+        Public DisabledBackColor, DisabledForeColor, WatermarkColor As Color, PreventEnterBeep As Boolean
     End Class
 
     Public Class ComboBoxEx
         Inherits ComboBox
-        Public Property Style As eDotNetBarStyle
+        Public Style As eDotNetBarStyle
         ' Owner-drawn modes still show the item text.
         Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
             e.DrawBackground()
@@ -219,12 +185,10 @@ Namespace DevComponents.DotNetBar.Controls
     Public Class Slider
         Inherits Control
         Private ReadOnly _bar As New TrackBar With {.AutoSize = False, .TickStyle = TickStyle.None, .Dock = DockStyle.Fill, .Maximum = 100}
-        Private ReadOnly _label As New Label With {.Dock = DockStyle.Left, .Width = 110, .TextAlign = ContentAlignment.MiddleLeft}
+        Private ReadOnly _label As New Label With {.Dock = DockStyle.Left, .AutoSize = True, .TextAlign = ContentAlignment.MiddleLeft}
         Public Event ValueChanged As EventHandler
-        Public ReadOnly Property BackgroundStyle As New ElementStyle
-        Public Property FocusCuesEnabled As Boolean
-        Public Property LabelPosition As eSliderLabelPosition
-        Public Property Style As eDotNetBarStyle
+        Public ReadOnly BackgroundStyle As New ElementStyle
+        Public FocusCuesEnabled As Boolean, LabelPosition As eSliderLabelPosition, Style As eDotNetBarStyle
 
         Public Sub New()
             Controls.Add(_bar)
@@ -258,7 +222,7 @@ Namespace DevComponents.DotNetBar.Controls
         End Property
         Public Overrides Property Text As String
             Get
-                Return If(_label Is Nothing, "", _label.Text)
+                Return _label?.Text
             End Get
             Set(value As String)
                 If _label IsNot Nothing Then _label.Text = value
@@ -270,10 +234,8 @@ Namespace DevComponents.DotNetBar.Controls
     Public Class SymbolBox
         Inherits Control
         Private _symbol As String
-        Public ReadOnly Property BackgroundStyle As New ElementStyle
-        Public Property SymbolColor As Color
-        Public Property SymbolSet As eSymbolSet
-        Public Property SymbolSize As Single
+        Public ReadOnly BackgroundStyle As New ElementStyle
+        Public SymbolColor As Color, SymbolSet As eSymbolSet, SymbolSize As Single
 
         Public Property Symbol As String
             Get
