@@ -90,6 +90,7 @@ Partial Class frm_Main
         Me.MainListView.Dock = System.Windows.Forms.DockStyle.Top
         Me.MainListView.Name = "MainListView"
         Me.MainListView.Size = New System.Drawing.Size(300, 200)
+        Me.PrimaryColumnHeader.Text = "Categories"
         Me.PrimaryColumnHeader.Width = 280
         '
         'SecondaryListView
@@ -97,6 +98,7 @@ Partial Class frm_Main
         Me.SecondaryListView.Columns.Add(Me.SecondaryColumnHeader)
         Me.SecondaryListView.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SecondaryListView.Name = "SecondaryListView"
+        Me.SecondaryColumnHeader.Text = "Streams"
         Me.SecondaryColumnHeader.Width = 280
         '
         'ChannelList

@@ -18,8 +18,9 @@ Friend Module Support
                 Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
                 probe.Stop()
                 Dim exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "IptvServer", "bin", "Debug", "net48", "IptvServer.exe")
-                _server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", """" & exe & """ " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() _server.Kill()
+                ' Both streams redirected, so the server holds no pipe of the runner's open.
+                _server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", """" & exe & """ " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() _server.Kill()
                 _server.StandardOutput.ReadLine()
                 _url = "http://127.0.0.1:" & port & "/"
             End If
