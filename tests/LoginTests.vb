@@ -14,6 +14,11 @@ Public Class LoginTests
         Return JArray.Parse(IO.File.ReadAllText(SystemHelpers.DatabaseName)).Select(Function(a) CStr(a("name"))).ToArray()
     End Function
 
+    Private Shared Sub PressFirstAccount(form As frm_Login)
+        form.ItemListView.Items(0).Selected = True
+        Raise(form.ItemListView, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+    End Sub
+
     <Fact>
     Public Sub SavedAccountsAppearOnLoad()
         Using form As frm_Login = OpenWith(Account("First", "demo"), Account("Second", "demo"))
@@ -48,8 +53,7 @@ Public Class LoginTests
     <Fact>
     Public Sub WrongPasswordIsReported()
         Using form As frm_Login = OpenWith(Account("Bad", "wrong"))
-            form.ItemListView.Items(0).Selected = True
-            Raise(form.ItemListView, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+            PressFirstAccount(form)
             WaitFor(Function() form.StatusLabel.Text.Contains("""auth"":0"), "the refusal in the status bar")
         End Using
     End Sub
@@ -57,8 +61,7 @@ Public Class LoginTests
     <Fact>
     Public Sub GoodAccountOpensTheMainWindow()
         Using form As frm_Login = OpenWith(Account("Good", "demo"))
-            form.ItemListView.Items(0).Selected = True
-            Raise(form.ItemListView, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+            PressFirstAccount(form)
             WaitFor(Function() Application.OpenForms.OfType(Of frm_Main)().Any(), "the main window")
             Assert.False(form.Visible)
             Application.OpenForms.OfType(Of frm_Main)().Single().Close()
