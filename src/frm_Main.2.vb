@@ -252,14 +252,15 @@ Partial Public Class frm_Main
         Return String.Format("{0}://{1}:{2}/", server("server_protocol"), server("url"), server("port"))
     End Function
 
-    Private Function UserPath() As String
-        Dim user As JToken = _accountJson("user_info")
-        Return Uri.EscapeDataString(CStr(user("username"))) & "/" & Uri.EscapeDataString(CStr(user("password")))
+    ''' <summary>
+    ''' The answer's user_info field (username or password), escaped for an address.
+    ''' </summary>
+    Private Function Credential(ByVal name As String) As String
+        Return Uri.EscapeDataString(CStr(_accountJson("user_info")(name)))
     End Function
 
     Private Function CallApi(Of T)(ByVal action As String) As List(Of T)
-        Dim user As JToken = _accountJson("user_info")
-        Dim address As String = ServerRoot() & "player_api.php?username=" & Uri.EscapeDataString(CStr(user("username"))) & "&password=" & Uri.EscapeDataString(CStr(user("password"))) & "&action=" & action
+        Dim address As String = ServerRoot() & "player_api.php?username=" & Credential("username") & "&password=" & Credential("password") & "&action=" & action
         Using client As New Net.WebClient()
             Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of T))(client.DownloadString(address))
         End Using
@@ -327,7 +328,7 @@ Partial Public Class frm_Main
             _apiEndpoint = "movie"
             extension = stream.container_extension
         End If
-        Dim address As String = ServerRoot() & _apiEndpoint & "/" & UserPath() & "/" & stream.stream_id & "." & extension
+        Dim address As String = ServerRoot() & _apiEndpoint & "/" & Credential("username") & "/" & Credential("password") & "/" & stream.stream_id & "." & extension
         InfoLabel.Text = stream.name
         If SystemHelpers.LogFileName = "" Then
             VideoPlayer.Play(address)
