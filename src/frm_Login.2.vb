@@ -58,9 +58,8 @@ Partial Class frm_Login
 
     Private Sub OnItemListMouseDown(sender As Object, e As MouseEventArgs) Handles ItemListView.MouseDown
         ReportStatus(SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(18278)))
-        ' RunWorkerAsync throws InvalidOperationException while an earlier run is still busy, so
-        ' the worker must be idle when a mouse-down arrives.
-        LoginWorker.RunWorkerAsync()
+        ' A press while an earlier sign-in is still running starts no second one.
+        If Not LoginWorker.IsBusy Then LoginWorker.RunWorkerAsync()
     End Sub
 
     Private Sub OnKeyDownSubmit(sender As Object, e As KeyEventArgs) Handles ItemListView.KeyDown
@@ -68,9 +67,8 @@ Partial Class frm_Login
         ' through without effect.
         If CInt(e.KeyCode) = ResourceReader.ReadInt32(5816) Then
             ReportStatus(SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(18278)))
-            ' Same rule as the mouse-down path: this key must not be handled again until the
-            ' worker has finished.
-            LoginWorker.RunWorkerAsync()
+            ' Same rule as the mouse-down path: no second sign-in while one is running.
+            If Not LoginWorker.IsBusy Then LoginWorker.RunWorkerAsync()
         End If
     End Sub
 

@@ -61,6 +61,8 @@ Public Class LoginTests
     <Fact>
     Public Sub GoodAccountOpensTheMainWindow()
         Using form As frm_Login = OpenWith(Account("Good", "demo"))
+            ' A second press while the first sign-in runs starts no second one.
+            PressFirstAccount(form)
             PressFirstAccount(form)
             WaitFor(Function() Application.OpenForms.OfType(Of frm_Main)().Any(), "the main window")
             Assert.False(form.Visible)
