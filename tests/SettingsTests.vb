@@ -2,6 +2,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub SavedCacheIsWrittenReadBackAndShown()
         StartFresh()
+        Assert.Equal(SystemHelpers.AppDataFolder, IO.Path.GetDirectoryName(DefaultSettingsFolder))
         ' The save button confirms with a message box; close it as a user would.
         Using closer As New Timer With {.Interval = 100, .Enabled = True}
             AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) TypeOf f IsNot frm_Settings).ToList().ForEach(Sub(f) f.Close())

@@ -29,10 +29,16 @@ Friend Module Support
     End Property
 
     ''' <summary>
+    ''' The program's own settings path, as it stood before the first StartFresh.
+    ''' </summary>
+    Public DefaultSettingsFolder As String
+
+    ''' <summary>
     ''' Points the program's data folders at new empty ones and lets the workers' completions come
     ''' back to this thread, as they do on the program's UI thread; returns the accounts file.
     ''' </summary>
     Public Function StartFresh() As String
+        If DefaultSettingsFolder Is Nothing Then DefaultSettingsFolder = SystemHelpers.SettingsFolder
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         SystemHelpers.UserDataFolder = folder

@@ -6,7 +6,7 @@ Module SystemHelpers
     Public CompanyName As String
     Public VersionText As String
     Public AppDataFolder As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-    Public SettingsFolder As String = AppDataFolder & "IPTVPlayer"
+    Public SettingsFolder As String = System.IO.Path.Combine(AppDataFolder, "IPTVPlayer")
     Public DefaultCaption As String
     Public ErrorPrefix As String
     Public LogFileName As String
