@@ -114,7 +114,8 @@ Module SystemHelpers
     End Function
     Public Function GenerateRandomText(ByRef text As String) As String
         Dim result As String = Nothing
-        Dim generator As New Random
+        ' Static keeps one Random across calls, as in NextNumber, so rapid calls differ.
+        Static generator As New Random
         ' One character per started 60 characters of text, plus one: empty text gives 1 character,
         ' 120 characters give 3.
         For index As Integer = 0 To Len(text) Step 60
