@@ -19,7 +19,7 @@ Module SystemHelpers
     ''' Runs when the module is first touched; an exception here surfaces as
     ''' TypeInitializationException and leaves every member of this module unusable.
     ''' </summary>
-    Public MachineId As String = InstanceHolder089.c7a49ebb4a6fba060d77d37d8381b2372(InstanceHolder002.c57df9e8b12aa3c215f0bfcb6d14ecf0f())
+    Public MachineId As String = ComputeMd5Hash(Environment.MachineName)
 
     Public KeyLength As Integer
     Public IsDebugMode As Boolean
@@ -96,7 +96,7 @@ Module SystemHelpers
     End Function
 
     Public Function BuildKey(ByVal text As String) As String
-        Return InstanceHolderFour.c57df9e8b12aa3c215f0bfcb6d14ecf0f(InstanceHolder016.c57df9e8b12aa3c215f0bfcb6d14ecf0f(KeyLength, SingletonHolder0972.c57df9e8b12aa3c215f0bfcb6d14ecf0f(text)))
+        Return CStr(cls_Language.xTranslate(KeyLength, CUInt(Val(text))))
     End Function
     Public Function ShowMessage(ByVal message As String, ByVal titleText As String, ByVal urlText As String, ByVal icon As MessageBoxIcon) As Integer
         Dim header As String = message & Environment.NewLine & Environment.NewLine & Environment.NewLine
@@ -161,7 +161,7 @@ Module SystemHelpers
     Public Function ComputeMd5Hash(ByVal input As String) As String
         Using md5Hasher As System.Security.Cryptography.MD5 = System.Security.Cryptography.MD5.Create()
             ' MD5 yields 16 bytes, so the result is always 32 uppercase hex characters.
-            Dim hashBytes As Byte() = md5Hasher.ComputeHash(SingletonHolder049.c57df9e8b12aa3c215f0bfcb6d14ecf0f().GetBytes(input))
+            Dim hashBytes As Byte() = md5Hasher.ComputeHash(System.Text.Encoding.UTF8.GetBytes(input))
             Dim builder As New System.Text.StringBuilder()
             For index As Integer = 0 To hashBytes.Length - 1
                 builder.Append(hashBytes(index).ToString("X2"))
