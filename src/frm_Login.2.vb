@@ -17,10 +17,10 @@ Partial Class frm_Login
     Friend WithEvents FormPanel As DevComponents.DotNetBar.PanelEx
     Friend WithEvents ConnectSymbol As DevComponents.DotNetBar.Controls.SymbolBox
     Friend WithEvents MessageLabel As DevComponents.DotNetBar.LabelX
+    Friend WithEvents AccountNameTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ServerTextBox As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents UsernameTextBox As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents PasswordTextBox As DevComponents.DotNetBar.Controls.TextBoxX
-    Friend WithEvents ServerTextBox As DevComponents.DotNetBar.Controls.TextBoxX
-    Friend WithEvents PortTextBox As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents UsernameSymbol As DevComponents.DotNetBar.Controls.SymbolBox
     Friend WithEvents PasswordSymbol As DevComponents.DotNetBar.Controls.SymbolBox
     Friend WithEvents ServerSymbol As DevComponents.DotNetBar.Controls.SymbolBox
@@ -45,8 +45,8 @@ Partial Class frm_Login
     End Sub
 
     Private Sub SubmitLogin(sender As Object, e As EventArgs) Handles LoginButton.Click
-        ' Fields go through as typed: the port stays text and empty boxes pass empty strings.
-        Dim result As Object = StartLogin(UsernameTextBox.Text, PasswordTextBox.Text, ServerTextBox.Text, PortTextBox.Text, Nothing)
+        ' Fields go through as typed: empty boxes pass empty strings.
+        AddAccount(AccountNameTextBox.Text, ServerTextBox.Text, UsernameTextBox.Text, PasswordTextBox.Text, Nothing)
     End Sub
 
     Private Function ReportStatus(message As String) As Boolean
@@ -80,10 +80,10 @@ Partial Class frm_Login
     Private Sub ResetLoginForm(sender As Object, e As EventArgs) Handles ConnectSymbol.Click
         ' Assigning Nothing to Text leaves an empty string, so later reads of these boxes never
         ' see null.
+        AccountNameTextBox.Text = Nothing
+        ServerTextBox.Text = Nothing
         UsernameTextBox.Text = Nothing
         PasswordTextBox.Text = Nothing
-        ServerTextBox.Text = Nothing
-        PortTextBox.Text = Nothing
         MessageLabel.ForeColor = Color.FromArgb(ResourceReader.ReadInt32(5944))
         MessageLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(18226))
         ConnectButton.Visible = ResourceReader.ReadInt32(5948) <> 0
@@ -106,7 +106,7 @@ Partial Class frm_Login
     ''' <summary>
     ''' Adds the new account to the list (in item, or a new item when item is Nothing) and saves.
     ''' </summary>
-    Private Function StartLogin(accountName As String, serverUrl As String, userName As String, password As String, item As ListViewItem) As ListViewItem
+    Private Function AddAccount(accountName As String, serverUrl As String, userName As String, password As String, item As ListViewItem) As ListViewItem
         item = If(item, New ListViewItem(accountName))
         item.Tag = New JObject From {{"name", accountName}, {"url", serverUrl}, {"username", userName}, {"password", password}}
         ItemListView.Items.Add(item)

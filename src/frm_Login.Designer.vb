@@ -31,10 +31,10 @@ Partial Class frm_Login
         Me.ServerSymbol = New DevComponents.DotNetBar.Controls.SymbolBox()
         Me.PasswordSymbol = New DevComponents.DotNetBar.Controls.SymbolBox()
         Me.UsernameSymbol = New DevComponents.DotNetBar.Controls.SymbolBox()
-        Me.PortTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.ServerTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.PasswordTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.UsernameTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.ServerTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.AccountNameTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.FormPanel = New DevComponents.DotNetBar.PanelEx()
         Me.ConnectSymbol = New DevComponents.DotNetBar.Controls.SymbolBox()
         Me.MessageLabel = New DevComponents.DotNetBar.LabelX()
@@ -197,10 +197,10 @@ Partial Class frm_Login
         Me.ButtonPanel.Controls.Add(Me.ServerSymbol)
         Me.ButtonPanel.Controls.Add(Me.PasswordSymbol)
         Me.ButtonPanel.Controls.Add(Me.UsernameSymbol)
-        Me.ButtonPanel.Controls.Add(Me.PortTextBox)
-        Me.ButtonPanel.Controls.Add(Me.ServerTextBox)
         Me.ButtonPanel.Controls.Add(Me.PasswordTextBox)
         Me.ButtonPanel.Controls.Add(Me.UsernameTextBox)
+        Me.ButtonPanel.Controls.Add(Me.ServerTextBox)
+        Me.ButtonPanel.Controls.Add(Me.AccountNameTextBox)
         Me.ButtonPanel.Controls.Add(Me.FormPanel)
         Me.ButtonPanel.DisabledBackColor = System.Drawing.Color.Empty
         Me.ButtonPanel.Location = New System.Drawing.Point(0, 0)
@@ -391,49 +391,6 @@ Partial Class frm_Login
         Me.UsernameSymbol.TabIndex = 26
         Me.UsernameSymbol.Text = "UsernameSymbol"
         '
-        'PortTextBox
-        '
-        Me.PortTextBox.BackColor = System.Drawing.Color.White
-        '
-        '
-        '
-        Me.PortTextBox.Border.BackColor = System.Drawing.Color.White
-        Me.PortTextBox.Border.Class = "TextBoxBorder"
-        Me.PortTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.PortTextBox.DisabledBackColor = System.Drawing.Color.White
-        Me.PortTextBox.DisabledForeColor = System.Drawing.Color.DarkGray
-        Me.PortTextBox.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.PortTextBox.ForeColor = System.Drawing.Color.Black
-        Me.PortTextBox.Location = New System.Drawing.Point(352, 0)
-        Me.PortTextBox.Name = "PortTextBox"
-        Me.PortTextBox.PreventEnterBeep = True
-        Me.PortTextBox.Size = New System.Drawing.Size(89, 56)
-        Me.PortTextBox.TabIndex = 29
-        Me.PortTextBox.UseSystemPasswordChar = True
-        Me.PortTextBox.WatermarkColor = System.Drawing.Color.Gray
-        Me.PortTextBox.WordWrap = False
-        '
-        'ServerTextBox
-        '
-        Me.ServerTextBox.BackColor = System.Drawing.Color.White
-        '
-        '
-        '
-        Me.ServerTextBox.Border.BackColor = System.Drawing.Color.White
-        Me.ServerTextBox.Border.Class = "TextBoxBorder"
-        Me.ServerTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.ServerTextBox.DisabledBackColor = System.Drawing.Color.White
-        Me.ServerTextBox.DisabledForeColor = System.Drawing.Color.DarkGray
-        Me.ServerTextBox.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.ServerTextBox.ForeColor = System.Drawing.Color.Black
-        Me.ServerTextBox.Location = New System.Drawing.Point(441, 0)
-        Me.ServerTextBox.Name = "ServerTextBox"
-        Me.ServerTextBox.PreventEnterBeep = True
-        Me.ServerTextBox.Size = New System.Drawing.Size(188, 56)
-        Me.ServerTextBox.TabIndex = 29
-        Me.ServerTextBox.WatermarkColor = System.Drawing.Color.Gray
-        Me.ServerTextBox.WordWrap = False
-        '
         'PasswordTextBox
         '
         Me.PasswordTextBox.BackColor = System.Drawing.Color.White
@@ -447,11 +404,12 @@ Partial Class frm_Login
         Me.PasswordTextBox.DisabledForeColor = System.Drawing.Color.DarkGray
         Me.PasswordTextBox.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.PasswordTextBox.ForeColor = System.Drawing.Color.Black
-        Me.PasswordTextBox.Location = New System.Drawing.Point(0, 0)
+        Me.PasswordTextBox.Location = New System.Drawing.Point(352, 0)
         Me.PasswordTextBox.Name = "PasswordTextBox"
         Me.PasswordTextBox.PreventEnterBeep = True
-        Me.PasswordTextBox.Size = New System.Drawing.Size(352, 56)
+        Me.PasswordTextBox.Size = New System.Drawing.Size(89, 56)
         Me.PasswordTextBox.TabIndex = 29
+        Me.PasswordTextBox.UseSystemPasswordChar = True
         Me.PasswordTextBox.WatermarkColor = System.Drawing.Color.Gray
         Me.PasswordTextBox.WordWrap = False
         '
@@ -468,13 +426,55 @@ Partial Class frm_Login
         Me.UsernameTextBox.DisabledForeColor = System.Drawing.Color.DarkGray
         Me.UsernameTextBox.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.UsernameTextBox.ForeColor = System.Drawing.Color.Black
-        Me.UsernameTextBox.Location = New System.Drawing.Point(629, 0)
+        Me.UsernameTextBox.Location = New System.Drawing.Point(441, 0)
         Me.UsernameTextBox.Name = "UsernameTextBox"
         Me.UsernameTextBox.PreventEnterBeep = True
-        Me.UsernameTextBox.Size = New System.Drawing.Size(90, 56)
+        Me.UsernameTextBox.Size = New System.Drawing.Size(188, 56)
         Me.UsernameTextBox.TabIndex = 29
         Me.UsernameTextBox.WatermarkColor = System.Drawing.Color.Gray
         Me.UsernameTextBox.WordWrap = False
+        '
+        'ServerTextBox
+        '
+        Me.ServerTextBox.BackColor = System.Drawing.Color.White
+        '
+        '
+        '
+        Me.ServerTextBox.Border.BackColor = System.Drawing.Color.White
+        Me.ServerTextBox.Border.Class = "TextBoxBorder"
+        Me.ServerTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.ServerTextBox.DisabledBackColor = System.Drawing.Color.White
+        Me.ServerTextBox.DisabledForeColor = System.Drawing.Color.DarkGray
+        Me.ServerTextBox.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ServerTextBox.ForeColor = System.Drawing.Color.Black
+        Me.ServerTextBox.Location = New System.Drawing.Point(0, 0)
+        Me.ServerTextBox.Name = "ServerTextBox"
+        Me.ServerTextBox.PreventEnterBeep = True
+        Me.ServerTextBox.Size = New System.Drawing.Size(352, 56)
+        Me.ServerTextBox.TabIndex = 29
+        Me.ServerTextBox.WatermarkColor = System.Drawing.Color.Gray
+        Me.ServerTextBox.WordWrap = False
+        '
+        'AccountNameTextBox
+        '
+        Me.AccountNameTextBox.BackColor = System.Drawing.Color.White
+        '
+        '
+        '
+        Me.AccountNameTextBox.Border.BackColor = System.Drawing.Color.White
+        Me.AccountNameTextBox.Border.Class = "TextBoxBorder"
+        Me.AccountNameTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.AccountNameTextBox.DisabledBackColor = System.Drawing.Color.White
+        Me.AccountNameTextBox.DisabledForeColor = System.Drawing.Color.DarkGray
+        Me.AccountNameTextBox.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.AccountNameTextBox.ForeColor = System.Drawing.Color.Black
+        Me.AccountNameTextBox.Location = New System.Drawing.Point(629, 0)
+        Me.AccountNameTextBox.Name = "AccountNameTextBox"
+        Me.AccountNameTextBox.PreventEnterBeep = True
+        Me.AccountNameTextBox.Size = New System.Drawing.Size(90, 56)
+        Me.AccountNameTextBox.TabIndex = 29
+        Me.AccountNameTextBox.WatermarkColor = System.Drawing.Color.Gray
+        Me.AccountNameTextBox.WordWrap = False
         '
         'FormPanel
         '

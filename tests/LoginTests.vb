@@ -29,10 +29,10 @@ Public Class LoginTests
     <Fact>
     Public Sub NewAccountIsListedAndSaved()
         Using form As frm_Login = OpenWith()
-            form.UsernameTextBox.Text = "Home"
-            form.PasswordTextBox.Text = "http://example.invalid/"
-            form.ServerTextBox.Text = "me"
-            form.PortTextBox.Text = "secret"
+            form.AccountNameTextBox.Text = "Home"
+            form.ServerTextBox.Text = "http://example.invalid/"
+            form.UsernameTextBox.Text = "me"
+            form.PasswordTextBox.Text = "secret"
             form.LoginButton.PerformClick()
             Assert.Equal("Home", form.ItemListView.Items(0).Text)
             Dim saved As JToken = JArray.Parse(IO.File.ReadAllText(SystemHelpers.DatabaseName))(0)
@@ -74,11 +74,11 @@ Public Class LoginTests
     <Fact>
     Public Sub CloseSymbolEmptiesTheBoxes()
         Using form As frm_Login = OpenWith()
-            For Each box As TextBox In {form.UsernameTextBox, form.PasswordTextBox, form.ServerTextBox, form.PortTextBox}
+            For Each box As TextBox In {form.AccountNameTextBox, form.ServerTextBox, form.UsernameTextBox, form.PasswordTextBox}
                 box.Text = "x"
             Next
             Raise(form.ConnectSymbol, "OnClick", EventArgs.Empty)
-            Assert.Equal({"", "", "", ""}, {form.UsernameTextBox.Text, form.PasswordTextBox.Text, form.ServerTextBox.Text, form.PortTextBox.Text})
+            Assert.Equal({"", "", "", ""}, {form.AccountNameTextBox.Text, form.ServerTextBox.Text, form.UsernameTextBox.Text, form.PasswordTextBox.Text})
         End Using
     End Sub
 End Class
