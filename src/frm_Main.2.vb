@@ -11,7 +11,7 @@ Partial Public Class frm_Main
         StreamStatusSymbol.Symbol = ChrW(ResourceReader.ReadInt32(9632))
         StreamPerformanceLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(24104))
         StreamStatusProgressBar.Value = ResourceReader.ReadInt32(9636)
-        StatusText.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(24109))
+        PlayingStatusLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(24109))
         PlayButton.Tag = EmbeddedStringReader.ReadString(22746)
         PlayButton.Symbol = EmbeddedStringReader.ReadString(21121)
         SeekTrack.Value = ResourceReader.ReadInt32(9640)
@@ -34,7 +34,7 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub LoadAudioTracks(sender As Object, e As EventArgs) Handles AudioTracksComboBox.SelectedIndexChanged
+    Private Sub SelectAudioTrack(sender As Object, e As EventArgs) Handles AudioTracksComboBox.SelectedIndexChanged
         If Not _audioTracksLoaded Then
             ' The player's track list is copied with ToList before it goes to the combo box, so
             ' the box gets a snapshot. Later track changes in the player need another load.
@@ -42,7 +42,7 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub LoadSubtitleTracks(sender As Object, e As EventArgs) Handles SubtitleTracksComboBox.SelectedIndexChanged
+    Private Sub SelectSubtitleTrack(sender As Object, e As EventArgs) Handles SubtitleTracksComboBox.SelectedIndexChanged
         If Not _isAckReceived Then
             VideoPlayer.SubTitles.Current = VideoPlayer.SubTitles.All.ToList()(SubtitleTracksComboBox.SelectedIndex)
         End If
@@ -56,7 +56,7 @@ Partial Public Class frm_Main
     End Sub
 
     Private Sub OnLengthChanged(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerLengthChangedEventArgs) Handles VideoPlayer.LengthChanged
-        ' OnLengthChanged, OnPlaybackToggleClick and UpdateTimeDisplay all gate on this same call
+        ' OnLengthChanged, OnSeekTrackMouseUp and UpdateTimeDisplay all gate on this same call
         ' over _apiEndpoint, so change them together.
         If CompilerServices.Operators.CompareString(_apiEndpoint, EmbeddedStringReader.ReadString(22972), ResourceReader.ReadInt32(9752) <> 0) <> ResourceReader.ReadInt32(9756) Then
             ' The seek bar range comes from the player's length, so seeking and the time display
@@ -65,8 +65,8 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub OnPlaybackToggleClick(sender As Object, e As MouseEventArgs) Handles SeekTrack.MouseUp
-        _isPlaying = ResourceReader.ReadInt32(9760) <> 0
+    Private Sub OnSeekTrackMouseUp(sender As Object, e As MouseEventArgs) Handles SeekTrack.MouseUp
+        _isSeeking = ResourceReader.ReadInt32(9760) <> 0
         ' When this matches, the bar is reset instead of seeking, so the player position is left
         ' as it was.
         If CompilerServices.Operators.CompareString(_apiEndpoint, EmbeddedStringReader.ReadString(22972), ResourceReader.ReadInt32(9764) <> 0) = ResourceReader.ReadInt32(9768) Then
@@ -92,14 +92,14 @@ Partial Public Class frm_Main
         HandlePlayerMouseUp()
     End Sub
 
-    Private Sub OnMuteChanged(sender As Object, e As EventArgs) Handles SoundOffRadialButton.Click
+    Private Sub OnSoundOffClick(sender As Object, e As EventArgs) Handles SoundOffRadialButton.Click
         VideoPlayer.Audio.IsMute = ResourceReader.ReadInt32(9916) <> 0
-        StateSymbol.Symbol = ChrW(ResourceReader.ReadInt32(9920))
+        VolumeSymbol.Symbol = ChrW(ResourceReader.ReadInt32(9920))
     End Sub
 
-    Private Sub OnRepeatChanged(sender As Object, e As EventArgs) Handles SoundOnRadialButton.Click
+    Private Sub OnSoundOnClick(sender As Object, e As EventArgs) Handles SoundOnRadialButton.Click
         VideoPlayer.Audio.IsMute = ResourceReader.ReadInt32(9924) <> 0
-        StateSymbol.Symbol = ChrW(ResourceReader.ReadInt32(9928))
+        VolumeSymbol.Symbol = ChrW(ResourceReader.ReadInt32(9928))
     End Sub
 
     Private Sub PlayMedia(sender As Object, e As EventArgs) Handles PlayRadialButton.Click
@@ -114,7 +114,7 @@ Partial Public Class frm_Main
         VideoPlayer.Stop()
     End Sub
 
-    Private Sub ShowOpenDialog(sender As Object, e As EventArgs) Handles SettingsRadialButton.Click
+    Private Sub ShowSettings(sender As Object, e As EventArgs) Handles SettingsRadialButton.Click
         My.Forms.frm_Settings.ShowDialog()
     End Sub
 
@@ -134,7 +134,7 @@ Partial Public Class frm_Main
         HideControls()
     End Sub
 
-    Private Sub OnPanelMouseMove(sender As Object, e As MouseEventArgs) Handles RightPanel.MouseMove
+    Private Sub OnPanelMouseMove(sender As Object, e As MouseEventArgs) Handles VideoPanel.MouseMove
         ShowControls()
     End Sub
 
@@ -142,7 +142,7 @@ Partial Public Class frm_Main
         ShowControls()
     End Sub
 
-    Private Sub OnLabelMouseMove(sender As Object, e As MouseEventArgs) Handles InfoLabel.MouseMove
+    Private Sub OnLabelMouseMove(sender As Object, e As MouseEventArgs) Handles StreamNameLabel.MouseMove
         ShowControls()
     End Sub
 
@@ -150,7 +150,7 @@ Partial Public Class frm_Main
         ShowControls()
     End Sub
 
-    Private Sub OnBarMouseMove(sender As Object, e As MouseEventArgs) Handles RibbonPanel.MouseMove
+    Private Sub OnBarMouseMove(sender As Object, e As MouseEventArgs) Handles PlayBarPanel.MouseMove
         ShowControls()
     End Sub
 
@@ -162,13 +162,13 @@ Partial Public Class frm_Main
         PlayButton.Image = My.Resources.PlayButtonNormal
     End Sub
 
-    Private Sub OnMouseStateChanged(sender As Object, e As MouseEventArgs) Handles SeekTrack.MouseDown
-        _isPlaying = ResourceReader.ReadInt32(9932) <> 0
+    Private Sub OnSeekTrackMouseDown(sender As Object, e As MouseEventArgs) Handles SeekTrack.MouseDown
+        _isSeeking = ResourceReader.ReadInt32(9932) <> 0
     End Sub
 
     Private Sub OnMediaOpening(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerOpeningEventArgs) Handles VideoPlayer.Opening
         _isFormReady = ResourceReader.ReadInt32(9972) <> 0
-        StatusText.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(24151))
+        PlayingStatusLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(24151))
     End Sub
 
     Private Sub OnLibDirectoryNeeded(sender As Object, e As Vlc.DotNet.Forms.VlcLibDirectoryNeededEventArgs) Handles VideoPlayer.VlcLibDirectoryNeeded
@@ -177,11 +177,11 @@ Partial Public Class frm_Main
         e.VlcLibDirectory = New IO.DirectoryInfo(Application.StartupPath)
     End Sub
 
-    Private Sub OnVideoPanelResize(sender As Object, e As EventArgs) Handles RightPanel.Resize
+    Private Sub OnVideoPanelResize(sender As Object, e As EventArgs) Handles VideoPanel.Resize
         UpdateVideoLayout()
     End Sub
 
-    Private Sub OnVideoPanelMouseDown(sender As Object, e As MouseEventArgs) Handles RightPanel.MouseDown
+    Private Sub OnVideoPanelMouseDown(sender As Object, e As MouseEventArgs) Handles VideoPanel.MouseDown
         UpdateVideoLayout()
     End Sub
 
@@ -206,21 +206,21 @@ Partial Public Class frm_Main
         If CompilerServices.Operators.CompareString(_currentStreamName, cursorPosition.ToString(), ResourceReader.ReadInt32(10024) <> 0) = ResourceReader.ReadInt32(10028) Then
             Return
         End If
-        ' ShowControls and HideControls use the same guard on RibbonPanel, so both do nothing
+        ' ShowControls and HideControls use the same guard on PlayBarPanel, so both do nothing
         ' while it returns true.
-        If Not RibbonPanel.Visible Then
-            RibbonPanel.Visible = ResourceReader.ReadInt32(10032) <> 0
-            ' Both show and hide pass UpdateTimer2 to the same call, so the timer follows every
+        If Not PlayBarPanel.Visible Then
+            PlayBarPanel.Visible = ResourceReader.ReadInt32(10032) <> 0
+            ' Both show and hide pass PlayBarTimer to the same call, so the timer follows every
             ' change of the panel's visibility.
-            UpdateTimer2.Start()
+            PlayBarTimer.Start()
         End If
     End Sub
 
     Private Sub HideControls()
-        If Not RibbonPanel.Visible Then
+        If Not PlayBarPanel.Visible Then
             _savedPosition = ResourceReader.ReadInt32(10036)
-            RibbonPanel.Visible = ResourceReader.ReadInt32(10040) <> 0
-            UpdateTimer2.Start()
+            PlayBarPanel.Visible = ResourceReader.ReadInt32(10040) <> 0
+            PlayBarTimer.Start()
         End If
     End Sub
 
@@ -240,7 +240,7 @@ Partial Public Class frm_Main
     ''' Keeps the stream status panel centred over the video panel.
     ''' </summary>
     Private Sub UpdateVideoLayout()
-        StreamStatusPanel.Location = New Point((RightPanel.ClientSize.Width - StreamStatusPanel.Width) \ 2, (RightPanel.ClientSize.Height - StreamStatusPanel.Height) \ 2)
+        StreamStatusPanel.Location = New Point((VideoPanel.ClientSize.Width - StreamStatusPanel.Width) \ 2, (VideoPanel.ClientSize.Height - StreamStatusPanel.Height) \ 2)
     End Sub
 
     ''' <summary>
@@ -271,28 +271,28 @@ Partial Public Class frm_Main
             If field.Name = "exp_date" OrElse field.Name = "created_at" Then
                 value = SystemHelpers.ToDate(value).ToString()
             End If
-            ChannelList.Items.Add(New ListViewItem({field.Name, value}))
+            AccountDetailsList.Items.Add(New ListViewItem({field.Name, value}))
         Next
         UpdateVideoLayout()
         TrySetStatusText("Loading categories")
-        MainWorker.RunWorkerAsync()
+        CategoryWorker.RunWorkerAsync()
     End Sub
 
-    Private Sub OnMainWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles MainWorker.DoWork
+    Private Sub OnMainWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles CategoryWorker.DoWork
         Dim live As List(Of dictionary_Live_Categories) = CallApi(Of dictionary_Live_Categories)("get_live_categories")
         Dim vod As List(Of dictionary_VOD_Categories) = CallApi(Of dictionary_VOD_Categories)("get_vod_categories")
         e.Result = live.Select(Function(category) New ListViewItem(category.category_name) With {.Tag = category}).Concat(
             vod.Select(Function(category) New ListViewItem(category.category_name) With {.Tag = category})).ToArray()
     End Sub
 
-    Private Sub OnCategorySelected(sender As Object, e As ListViewItemSelectionChangedEventArgs) Handles MainListView.ItemSelectionChanged
-        If e.IsSelected AndAlso Not LoadWorker.IsBusy Then
+    Private Sub OnCategorySelected(sender As Object, e As ListViewItemSelectionChangedEventArgs) Handles CategoryListView.ItemSelectionChanged
+        If e.IsSelected AndAlso Not StreamWorker.IsBusy Then
             TrySetStatusText("Loading " & e.Item.Text)
-            LoadWorker.RunWorkerAsync(e.Item.Tag)
+            StreamWorker.RunWorkerAsync(e.Item.Tag)
         End If
     End Sub
 
-    Private Sub OnLoadWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles LoadWorker.DoWork
+    Private Sub OnLoadWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles StreamWorker.DoWork
         If TypeOf e.Argument Is dictionary_Live_Categories Then
             e.Result = CallApi(Of dictionary_Live_Streams)("get_live_streams&category_id=" & e.Argument.category_id).Select(Function(stream) New ListViewItem(stream.name) With {.Tag = stream}).ToArray()
         Else
@@ -301,15 +301,15 @@ Partial Public Class frm_Main
     End Sub
 
     ''' <summary>
-    ''' Lists what a worker loaded: categories in MainListView, a category's streams in
-    ''' SecondaryListView.
+    ''' Lists what a worker loaded: categories in CategoryListView, a category's streams in
+    ''' StreamListView.
     ''' </summary>
-    Private Sub OnListLoaded(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles MainWorker.RunWorkerCompleted, LoadWorker.RunWorkerCompleted
+    Private Sub OnListLoaded(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CategoryWorker.RunWorkerCompleted, StreamWorker.RunWorkerCompleted
         If e.Error IsNot Nothing Then
             TrySetStatusText(e.Error.Message)
             Return
         End If
-        Dim list As ListView = If(sender Is MainWorker, MainListView, SecondaryListView)
+        Dim list As ListView = If(sender Is CategoryWorker, CategoryListView, StreamListView)
         list.Items.Clear()
         list.Items.AddRange(CType(e.Result, ListViewItem()))
         TrySetStatusText(list.Items.Count & " entries")
@@ -319,8 +319,8 @@ Partial Public Class frm_Main
     ''' Plays the activated stream: {protocol}://{url}:{port}/{live|movie}/{user}/{pass}/{id}.{ext},
     ''' with the saved network cache when there is one.
     ''' </summary>
-    Private Sub PlayStream(sender As Object, e As EventArgs) Handles SecondaryListView.ItemActivate
-        Dim stream As Object = SecondaryListView.SelectedItems(0).Tag
+    Private Sub PlayStream(sender As Object, e As EventArgs) Handles StreamListView.ItemActivate
+        Dim stream As Object = StreamListView.SelectedItems(0).Tag
         Dim extension As String = "ts"
         _apiEndpoint = "live"
         If TypeOf stream Is dictionary_VOD_Streams Then
@@ -328,7 +328,7 @@ Partial Public Class frm_Main
             extension = stream.container_extension
         End If
         Dim address As String = ServerRoot() & _apiEndpoint & "/" & Credential("username") & "/" & Credential("password") & "/" & stream.stream_id & "." & extension
-        InfoLabel.Text = stream.name
+        StreamNameLabel.Text = stream.name
         If SystemHelpers.LogFileName = "" Then
             VideoPlayer.Play(address)
         Else
@@ -350,7 +350,7 @@ Partial Public Class frm_Main
     ''' The seek bar follows the player's time unless the user holds it.
     ''' </summary>
     Private Sub OnTimeChanged(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerTimeChangedEventArgs) Handles VideoPlayer.TimeChanged
-        If Not _isPlaying Then
+        If Not _isSeeking Then
             SeekTrack.Value = CInt(Math.Min(e.NewTime, SeekTrack.Maximum))
         End If
     End Sub

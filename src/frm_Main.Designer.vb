@@ -2,53 +2,53 @@ Partial Class frm_Main
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents ExpandPanel As DevComponents.DotNetBar.ExpandablePanel
-    Friend WithEvents MainListView As ComponentOwl.BetterListView.BetterListView
-    Friend WithEvents SecondaryListView As ComponentOwl.BetterListView.BetterListView
+    Friend WithEvents CategoryListView As ComponentOwl.BetterListView.BetterListView
+    Friend WithEvents StreamListView As ComponentOwl.BetterListView.BetterListView
     Friend WithEvents PrimaryColumnHeader As ComponentOwl.BetterListView.BetterListViewColumnHeader
     Friend WithEvents SecondaryColumnHeader As ComponentOwl.BetterListView.BetterListViewColumnHeader
     Friend WithEvents StatusBar As DevComponents.DotNetBar.Metro.MetroStatusBar
     Friend WithEvents StatusLabel As DevComponents.DotNetBar.LabelItem
     Friend WithEvents ProgressBar As DevComponents.DotNetBar.ProgressBarItem
-    Friend WithEvents MainWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents CategoryWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents IconImages As System.Windows.Forms.ImageList
-    Friend WithEvents LoadWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents StreamWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents ChannelIcons As System.Windows.Forms.ImageList
     Friend WithEvents LeftPanel As System.Windows.Forms.Panel
-    Friend WithEvents RightPanel As System.Windows.Forms.Panel
+    Friend WithEvents VideoPanel As System.Windows.Forms.Panel
     Friend WithEvents VideoPlayer As Vlc.DotNet.Forms.VlcControl
-    Friend WithEvents RibbonPanel As DevComponents.DotNetBar.Ribbon.RibbonClientPanel
+    Friend WithEvents PlayBarPanel As DevComponents.DotNetBar.Ribbon.RibbonClientPanel
     Friend WithEvents PlayButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents SymbolIndicator As DevComponents.DotNetBar.Controls.SymbolBox
     Friend WithEvents VolumeTrack As Winamp.Components.WinampTrackBar
     Friend WithEvents SeekTrack As Winamp.Components.WinampTrackBar
     Friend WithEvents TimeLabel As DevComponents.DotNetBar.LabelX
-    Friend WithEvents StateSymbol As DevComponents.DotNetBar.Controls.SymbolBox
-    Friend WithEvents ChannelList As ComponentOwl.BetterListView.BetterListView
+    Friend WithEvents VolumeSymbol As DevComponents.DotNetBar.Controls.SymbolBox
+    Friend WithEvents AccountDetailsList As ComponentOwl.BetterListView.BetterListView
     Friend WithEvents ToolImages As System.Windows.Forms.ImageList
-    Friend WithEvents UpdateTimer2 As System.Windows.Forms.Timer
-    Friend WithEvents InfoLabel As DevComponents.DotNetBar.LabelX
-    Friend WithEvents StatusText As System.Windows.Forms.Label
+    Friend WithEvents PlayBarTimer As System.Windows.Forms.Timer
+    Friend WithEvents StreamNameLabel As DevComponents.DotNetBar.LabelX
+    Friend WithEvents PlayingStatusLabel As System.Windows.Forms.Label
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me._components = New System.ComponentModel.Container()
         Me.LeftPanel = New System.Windows.Forms.Panel()
-        Me.MainListView = New ComponentOwl.BetterListView.BetterListView()
+        Me.CategoryListView = New ComponentOwl.BetterListView.BetterListView()
         Me.PrimaryColumnHeader = New ComponentOwl.BetterListView.BetterListViewColumnHeader()
-        Me.SecondaryListView = New ComponentOwl.BetterListView.BetterListView()
+        Me.StreamListView = New ComponentOwl.BetterListView.BetterListView()
         Me.SecondaryColumnHeader = New ComponentOwl.BetterListView.BetterListViewColumnHeader()
-        Me.ChannelList = New ComponentOwl.BetterListView.BetterListView()
-        Me.RightPanel = New System.Windows.Forms.Panel()
+        Me.AccountDetailsList = New ComponentOwl.BetterListView.BetterListView()
+        Me.VideoPanel = New System.Windows.Forms.Panel()
         Me.VideoPlayer = New Vlc.DotNet.Forms.VlcControl()
         Me.AudioTrackPanel = New System.Windows.Forms.Panel()
-        Me.InfoLabel = New DevComponents.DotNetBar.LabelX()
+        Me.StreamNameLabel = New DevComponents.DotNetBar.LabelX()
         Me.AudioTracksComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me.SubtitleTracksComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
-        Me.RibbonPanel = New DevComponents.DotNetBar.Ribbon.RibbonClientPanel()
+        Me.PlayBarPanel = New DevComponents.DotNetBar.Ribbon.RibbonClientPanel()
         Me.PlayButton = New DevComponents.DotNetBar.ButtonX()
         Me.SeekTrack = New Winamp.Components.WinampTrackBar()
         Me.TimeLabel = New DevComponents.DotNetBar.LabelX()
-        Me.StateSymbol = New DevComponents.DotNetBar.Controls.SymbolBox()
+        Me.VolumeSymbol = New DevComponents.DotNetBar.Controls.SymbolBox()
         Me.ApplicationRadialMenu = New DevComponents.DotNetBar.RadialMenu()
         Me.PlayRadialButton = New DevComponents.DotNetBar.RadialMenuItem()
         Me.PauseRadialButton = New DevComponents.DotNetBar.RadialMenuItem()
@@ -60,64 +60,64 @@ Partial Class frm_Main
         Me.StreamStatusSymbol = New DevComponents.DotNetBar.Controls.SymbolBox()
         Me.StreamPerformanceLabel = New System.Windows.Forms.Label()
         Me.StreamStatusProgressBar = New DevComponents.DotNetBar.Controls.ProgressBarX()
-        Me.StatusText = New System.Windows.Forms.Label()
+        Me.PlayingStatusLabel = New System.Windows.Forms.Label()
         Me.StreamDetailsLabel = New DevComponents.DotNetBar.LabelX()
         Me.StatusBar = New DevComponents.DotNetBar.Metro.MetroStatusBar()
         Me.StatusLabel = New DevComponents.DotNetBar.LabelItem()
-        Me.MainWorker = New System.ComponentModel.BackgroundWorker()
-        Me.LoadWorker = New System.ComponentModel.BackgroundWorker()
+        Me.CategoryWorker = New System.ComponentModel.BackgroundWorker()
+        Me.StreamWorker = New System.ComponentModel.BackgroundWorker()
         Me.UpdateTimer = New System.Windows.Forms.Timer(Me._components)
-        Me.UpdateTimer2 = New System.Windows.Forms.Timer(Me._components)
+        Me.PlayBarTimer = New System.Windows.Forms.Timer(Me._components)
         Me.LeftPanel.SuspendLayout()
-        Me.RightPanel.SuspendLayout()
+        Me.VideoPanel.SuspendLayout()
         Me.AudioTrackPanel.SuspendLayout()
-        Me.RibbonPanel.SuspendLayout()
+        Me.PlayBarPanel.SuspendLayout()
         Me.StreamStatusPanel.SuspendLayout()
         Me.SuspendLayout()
         '
         'LeftPanel
         '
-        Me.LeftPanel.Controls.Add(Me.SecondaryListView)
-        Me.LeftPanel.Controls.Add(Me.MainListView)
-        Me.LeftPanel.Controls.Add(Me.ChannelList)
+        Me.LeftPanel.Controls.Add(Me.StreamListView)
+        Me.LeftPanel.Controls.Add(Me.CategoryListView)
+        Me.LeftPanel.Controls.Add(Me.AccountDetailsList)
         Me.LeftPanel.Dock = System.Windows.Forms.DockStyle.Left
         Me.LeftPanel.Name = "LeftPanel"
         Me.LeftPanel.Size = New System.Drawing.Size(300, 600)
         '
-        'MainListView
+        'CategoryListView
         '
-        Me.MainListView.Columns.Add(Me.PrimaryColumnHeader)
-        Me.MainListView.Dock = System.Windows.Forms.DockStyle.Top
-        Me.MainListView.Name = "MainListView"
-        Me.MainListView.Size = New System.Drawing.Size(300, 200)
+        Me.CategoryListView.Columns.Add(Me.PrimaryColumnHeader)
+        Me.CategoryListView.Dock = System.Windows.Forms.DockStyle.Top
+        Me.CategoryListView.Name = "CategoryListView"
+        Me.CategoryListView.Size = New System.Drawing.Size(300, 200)
         Me.PrimaryColumnHeader.Text = "Categories"
         Me.PrimaryColumnHeader.Width = 280
         '
-        'SecondaryListView
+        'StreamListView
         '
-        Me.SecondaryListView.Columns.Add(Me.SecondaryColumnHeader)
-        Me.SecondaryListView.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SecondaryListView.Name = "SecondaryListView"
+        Me.StreamListView.Columns.Add(Me.SecondaryColumnHeader)
+        Me.StreamListView.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.StreamListView.Name = "StreamListView"
         Me.SecondaryColumnHeader.Text = "Streams"
         Me.SecondaryColumnHeader.Width = 280
         '
-        'ChannelList
+        'AccountDetailsList
         '
-        Me.ChannelList.Columns.Add("", 110)
-        Me.ChannelList.Columns.Add("", 170)
-        Me.ChannelList.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.ChannelList.Name = "ChannelList"
-        Me.ChannelList.Size = New System.Drawing.Size(300, 190)
+        Me.AccountDetailsList.Columns.Add("", 110)
+        Me.AccountDetailsList.Columns.Add("", 170)
+        Me.AccountDetailsList.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.AccountDetailsList.Name = "AccountDetailsList"
+        Me.AccountDetailsList.Size = New System.Drawing.Size(300, 190)
         '
-        'RightPanel
+        'VideoPanel
         '
-        Me.RightPanel.BackColor = System.Drawing.Color.Black
-        Me.RightPanel.Controls.Add(Me.StreamStatusPanel)
-        Me.RightPanel.Controls.Add(Me.VideoPlayer)
-        Me.RightPanel.Controls.Add(Me.RibbonPanel)
-        Me.RightPanel.Controls.Add(Me.AudioTrackPanel)
-        Me.RightPanel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.RightPanel.Name = "RightPanel"
+        Me.VideoPanel.BackColor = System.Drawing.Color.Black
+        Me.VideoPanel.Controls.Add(Me.StreamStatusPanel)
+        Me.VideoPanel.Controls.Add(Me.VideoPlayer)
+        Me.VideoPanel.Controls.Add(Me.PlayBarPanel)
+        Me.VideoPanel.Controls.Add(Me.AudioTrackPanel)
+        Me.VideoPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.VideoPanel.Name = "VideoPanel"
         '
         'VideoPlayer
         '
@@ -127,18 +127,18 @@ Partial Class frm_Main
         'AudioTrackPanel
         '
         Me.AudioTrackPanel.BackColor = System.Drawing.Color.White
-        Me.AudioTrackPanel.Controls.Add(Me.InfoLabel)
+        Me.AudioTrackPanel.Controls.Add(Me.StreamNameLabel)
         Me.AudioTrackPanel.Controls.Add(Me.AudioTracksComboBox)
         Me.AudioTrackPanel.Controls.Add(Me.SubtitleTracksComboBox)
         Me.AudioTrackPanel.Dock = System.Windows.Forms.DockStyle.Top
         Me.AudioTrackPanel.Name = "AudioTrackPanel"
         Me.AudioTrackPanel.Size = New System.Drawing.Size(600, 30)
         '
-        'InfoLabel
+        'StreamNameLabel
         '
-        Me.InfoLabel.Location = New System.Drawing.Point(6, 4)
-        Me.InfoLabel.Name = "InfoLabel"
-        Me.InfoLabel.Size = New System.Drawing.Size(220, 22)
+        Me.StreamNameLabel.Location = New System.Drawing.Point(6, 4)
+        Me.StreamNameLabel.Name = "StreamNameLabel"
+        Me.StreamNameLabel.Size = New System.Drawing.Size(220, 22)
         '
         'AudioTracksComboBox
         '
@@ -156,17 +156,17 @@ Partial Class frm_Main
         Me.SubtitleTracksComboBox.Name = "SubtitleTracksComboBox"
         Me.SubtitleTracksComboBox.Size = New System.Drawing.Size(180, 22)
         '
-        'RibbonPanel
+        'PlayBarPanel
         '
-        Me.RibbonPanel.BackColor = System.Drawing.Color.White
-        Me.RibbonPanel.Controls.Add(Me.PlayButton)
-        Me.RibbonPanel.Controls.Add(Me.SeekTrack)
-        Me.RibbonPanel.Controls.Add(Me.TimeLabel)
-        Me.RibbonPanel.Controls.Add(Me.StateSymbol)
-        Me.RibbonPanel.Controls.Add(Me.ApplicationRadialMenu)
-        Me.RibbonPanel.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.RibbonPanel.Name = "RibbonPanel"
-        Me.RibbonPanel.Size = New System.Drawing.Size(600, 44)
+        Me.PlayBarPanel.BackColor = System.Drawing.Color.White
+        Me.PlayBarPanel.Controls.Add(Me.PlayButton)
+        Me.PlayBarPanel.Controls.Add(Me.SeekTrack)
+        Me.PlayBarPanel.Controls.Add(Me.TimeLabel)
+        Me.PlayBarPanel.Controls.Add(Me.VolumeSymbol)
+        Me.PlayBarPanel.Controls.Add(Me.ApplicationRadialMenu)
+        Me.PlayBarPanel.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.PlayBarPanel.Name = "PlayBarPanel"
+        Me.PlayBarPanel.Size = New System.Drawing.Size(600, 44)
         '
         'PlayButton
         '
@@ -188,12 +188,12 @@ Partial Class frm_Main
         Me.TimeLabel.Name = "TimeLabel"
         Me.TimeLabel.Size = New System.Drawing.Size(130, 22)
         '
-        'StateSymbol
+        'VolumeSymbol
         '
-        Me.StateSymbol.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
-        Me.StateSymbol.Location = New System.Drawing.Point(526, 8)
-        Me.StateSymbol.Name = "StateSymbol"
-        Me.StateSymbol.Size = New System.Drawing.Size(28, 28)
+        Me.VolumeSymbol.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
+        Me.VolumeSymbol.Location = New System.Drawing.Point(526, 8)
+        Me.VolumeSymbol.Name = "VolumeSymbol"
+        Me.VolumeSymbol.Size = New System.Drawing.Size(28, 28)
         '
         'ApplicationRadialMenu
         '
@@ -215,7 +215,7 @@ Partial Class frm_Main
         Me.StreamStatusPanel.Controls.Add(Me.StreamStatusSymbol)
         Me.StreamStatusPanel.Controls.Add(Me.StreamPerformanceLabel)
         Me.StreamStatusPanel.Controls.Add(Me.StreamStatusProgressBar)
-        Me.StreamStatusPanel.Controls.Add(Me.StatusText)
+        Me.StreamStatusPanel.Controls.Add(Me.PlayingStatusLabel)
         Me.StreamStatusPanel.Controls.Add(Me.StreamDetailsLabel)
         Me.StreamStatusPanel.Name = "StreamStatusPanel"
         Me.StreamStatusPanel.Size = New System.Drawing.Size(240, 130)
@@ -225,8 +225,8 @@ Partial Class frm_Main
         Me.StreamPerformanceLabel.Size = New System.Drawing.Size(224, 20)
         Me.StreamStatusProgressBar.Location = New System.Drawing.Point(8, 62)
         Me.StreamStatusProgressBar.Size = New System.Drawing.Size(224, 10)
-        Me.StatusText.Location = New System.Drawing.Point(8, 76)
-        Me.StatusText.Size = New System.Drawing.Size(224, 20)
+        Me.PlayingStatusLabel.Location = New System.Drawing.Point(8, 76)
+        Me.PlayingStatusLabel.Size = New System.Drawing.Size(224, 20)
         Me.StreamDetailsLabel.Location = New System.Drawing.Point(8, 100)
         Me.StreamDetailsLabel.Size = New System.Drawing.Size(224, 22)
         '
@@ -246,16 +246,16 @@ Partial Class frm_Main
         'frm_Main
         '
         Me.ClientSize = New System.Drawing.Size(1000, 622)
-        Me.Controls.Add(Me.RightPanel)
+        Me.Controls.Add(Me.VideoPanel)
         Me.Controls.Add(Me.LeftPanel)
         Me.Controls.Add(Me.StatusBar)
         Me.Name = "frm_Main"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "IPTV Player"
         Me.LeftPanel.ResumeLayout(False)
-        Me.RightPanel.ResumeLayout(False)
+        Me.VideoPanel.ResumeLayout(False)
         Me.AudioTrackPanel.ResumeLayout(False)
-        Me.RibbonPanel.ResumeLayout(False)
+        Me.PlayBarPanel.ResumeLayout(False)
         Me.StreamStatusPanel.ResumeLayout(False)
         Me.ResumeLayout(False)
 

@@ -107,7 +107,7 @@ Partial Class frm_Main
     Private _lastUpdateTime As DateTime
     Private _savedPosition As Integer
     Private _currentStreamName As String
-    Private _isPlaying As Boolean
+    Private _isSeeking As Boolean
     Private _isMuted As Boolean
     Private _audioTracksLoaded As Boolean
     Private _isAckReceived As Boolean

@@ -5,7 +5,7 @@ Public Class MainTests
         StartFresh()
         Dim form As New frm_Main(SignIn("demo", "demo"))
         form.Show()
-        WaitFor(Function() form.MainListView.Items.Count > 0, "the categories")
+        WaitFor(Function() form.CategoryListView.Items.Count > 0, "the categories")
         Return form
     End Function
 
@@ -14,18 +14,18 @@ Public Class MainTests
     End Sub
 
     Private Shared Sub Play(form As frm_Main, category As String, stream As String)
-        Choose(form.MainListView, category)
-        WaitFor(Function() form.SecondaryListView.Items.Cast(Of ListViewItem)().Any(Function(i) i.Text = stream), "the streams")
-        Choose(form.SecondaryListView, stream)
-        Raise(form.SecondaryListView, "OnItemActivate", EventArgs.Empty)
+        Choose(form.CategoryListView, category)
+        WaitFor(Function() form.StreamListView.Items.Cast(Of ListViewItem)().Any(Function(i) i.Text = stream), "the streams")
+        Choose(form.StreamListView, stream)
+        Raise(form.StreamListView, "OnItemActivate", EventArgs.Empty)
         WaitFor(Function() form.SeekTrack.Value > 0, "playback")
     End Sub
 
     <Fact>
     Public Sub CategoriesAndAccountDetailsShowOnOpen()
         Using form As frm_Main = OpenMain()
-            Assert.Equal({"News", "Sports", "Movies", "Cartoons"}, form.MainListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
-            Dim details = form.ChannelList.Items.Cast(Of ListViewItem)().ToDictionary(Function(i) i.Text, Function(i) i.SubItems(1).Text)
+            Assert.Equal({"News", "Sports", "Movies", "Cartoons"}, form.CategoryListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+            Dim details = form.AccountDetailsList.Items.Cast(Of ListViewItem)().ToDictionary(Function(i) i.Text, Function(i) i.SubItems(1).Text)
             Assert.Equal("demo", details("username"))
             Assert.Equal(SystemHelpers.ToDate("2082758400").ToString(), details("exp_date"))
         End Using
@@ -34,9 +34,9 @@ Public Class MainTests
     <Fact>
     Public Sub ChosenCategoryListsItsStreams()
         Using form As frm_Main = OpenMain()
-            Choose(form.MainListView, "Sports")
-            WaitFor(Function() form.SecondaryListView.Items.Count = 2, "the streams")
-            Assert.Equal({"Test Sports One", "Test Sports Two"}, form.SecondaryListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+            Choose(form.CategoryListView, "Sports")
+            WaitFor(Function() form.StreamListView.Items.Count = 2, "the streams")
+            Assert.Equal({"Test Sports One", "Test Sports Two"}, form.StreamListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
         End Using
     End Sub
 
@@ -45,7 +45,7 @@ Public Class MainTests
         Using form As frm_Main = OpenMain()
             Play(form, "Movies", "Test Movie One")
             Assert.EndsWith("/movie/demo/demo/1001.mp4", form.VideoPlayer.VlcMediaPlayer.Media.Mrl)
-            Assert.Equal("Test Movie One", form.InfoLabel.Text)
+            Assert.Equal("Test Movie One", form.StreamNameLabel.Text)
             Assert.InRange(form.SeekTrack.Maximum, 4500, 5500)
             Dim shown As String = form.TimeLabel.Text
             WaitFor(Function() form.TimeLabel.Text <> shown, "the time label to move")
