@@ -51,13 +51,13 @@ Partial Class frm_Login
 
     Private Function ReportStatus(message As String) As Boolean
         StatusLabel.Refresh()
-        StatusLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(19349)) & message
+        StatusLabel.Text = SystemHelpers.Translate(EmbeddedStringReader.ReadString(19349)) & message
         ' The result does not depend on the message, and the callers shown ignore it.
         Return ResourceReader.ReadInt32(5812) <> 0
     End Function
 
     Private Sub OnItemListMouseDown(sender As Object, e As MouseEventArgs) Handles ItemListView.MouseDown
-        ReportStatus(SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(18278)))
+        ReportStatus(SystemHelpers.Translate(EmbeddedStringReader.ReadString(18278)))
         ' A press while an earlier sign-in is still running starts no second one.
         If Not LoginWorker.IsBusy Then LoginWorker.RunWorkerAsync()
     End Sub
@@ -66,7 +66,7 @@ Partial Class frm_Login
         ' Only the key whose code matches the stored integer starts sign-in; every other key falls
         ' through without effect.
         If CInt(e.KeyCode) = ResourceReader.ReadInt32(5816) Then
-            ReportStatus(SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(18278)))
+            ReportStatus(SystemHelpers.Translate(EmbeddedStringReader.ReadString(18278)))
             ' Same rule as the mouse-down path: no second sign-in while one is running.
             If Not LoginWorker.IsBusy Then LoginWorker.RunWorkerAsync()
         End If
@@ -85,7 +85,7 @@ Partial Class frm_Login
         UsernameTextBox.Text = Nothing
         PasswordTextBox.Text = Nothing
         MessageLabel.ForeColor = Color.FromArgb(ResourceReader.ReadInt32(5944))
-        MessageLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(18226))
+        MessageLabel.Text = SystemHelpers.Translate(EmbeddedStringReader.ReadString(18226))
         ConnectButton.Visible = ResourceReader.ReadInt32(5948) <> 0
         ' Any nonzero stored value sets the flag; zero clears it.
         _loginInProgress = ResourceReader.ReadInt32(5952) <> 0
@@ -97,8 +97,8 @@ Partial Class frm_Login
     ''' itself (name, url, username, password) kept in the item's Tag.
     ''' </summary>
     Private Sub LoadAccounts()
-        If Not IO.File.Exists(SystemHelpers.DatabaseName) Then Return
-        For Each account As JObject In JArray.Parse(IO.File.ReadAllText(SystemHelpers.DatabaseName))
+        If Not IO.File.Exists(SystemHelpers.AccountsFile) Then Return
+        For Each account As JObject In JArray.Parse(IO.File.ReadAllText(SystemHelpers.AccountsFile))
             ItemListView.Items.Add(New ListViewItem(CStr(account("name"))) With {.Tag = account})
         Next
     End Sub
@@ -116,7 +116,7 @@ Partial Class frm_Login
 
     Private Sub SaveAccountOrder()
         Dim accounts As New JArray(ItemListView.Items.Cast(Of ListViewItem)().Select(Function(item) item.Tag))
-        IO.File.WriteAllText(SystemHelpers.DatabaseName, accounts.ToString())
+        IO.File.WriteAllText(SystemHelpers.AccountsFile, accounts.ToString())
     End Sub
 
     Private Sub OnLoginWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles LoginWorker.DoWork

@@ -9,9 +9,9 @@ Partial Public Class frm_Main
     ''' </summary>
     Private Sub ResetPlaybackControls()
         StreamStatusSymbol.Symbol = ChrW(ResourceReader.ReadInt32(9632))
-        StreamPerformanceLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(24104))
+        StreamPerformanceLabel.Text = SystemHelpers.Translate(EmbeddedStringReader.ReadString(24104))
         StreamStatusProgressBar.Value = ResourceReader.ReadInt32(9636)
-        PlayingStatusLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(24109))
+        PlayingStatusLabel.Text = SystemHelpers.Translate(EmbeddedStringReader.ReadString(24109))
         PlayButton.Tag = EmbeddedStringReader.ReadString(22746)
         PlayButton.Symbol = EmbeddedStringReader.ReadString(21121)
         SeekTrack.Value = ResourceReader.ReadInt32(9640)
@@ -80,7 +80,7 @@ Partial Public Class frm_Main
 
     Private Sub UpdateTimeDisplay(sender As Object, e As EventArgs) Handles UpdateTimer.Tick
         If CompilerServices.Operators.CompareString(_apiEndpoint, EmbeddedStringReader.ReadString(22972), ResourceReader.ReadInt32(9776) <> 0) <> ResourceReader.ReadInt32(9780) Then
-            Dim prefix As String = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(24146))
+            Dim prefix As String = SystemHelpers.Translate(EmbeddedStringReader.ReadString(24146))
             ' Elapsed time comes from the seek bar, not the player, so the label shows where the
             ' bar sits, including during a drag.
             Dim elapsed As TimeSpan = TimeSpan.FromMilliseconds(SeekTrack.Value)
@@ -168,7 +168,7 @@ Partial Public Class frm_Main
 
     Private Sub OnMediaOpening(sender As Object, e As Vlc.DotNet.Core.VlcMediaPlayerOpeningEventArgs) Handles VideoPlayer.Opening
         _isFormReady = ResourceReader.ReadInt32(9972) <> 0
-        PlayingStatusLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(24151))
+        PlayingStatusLabel.Text = SystemHelpers.Translate(EmbeddedStringReader.ReadString(24151))
     End Sub
 
     Private Sub OnLibDirectoryNeeded(sender As Object, e As Vlc.DotNet.Forms.VlcLibDirectoryNeededEventArgs) Handles VideoPlayer.VlcLibDirectoryNeeded
@@ -192,7 +192,7 @@ Partial Public Class frm_Main
         ' StatusLabel is acted on before its new text is set.
         StatusLabel.Refresh()
         ' The text is a fixed prefix joined with pathText.
-        StatusLabel.Text = SystemHelpers.BuildKey(EmbeddedStringReader.ReadString(19349)) & pathText
+        StatusLabel.Text = SystemHelpers.Translate(EmbeddedStringReader.ReadString(19349)) & pathText
         Return ResourceReader.ReadInt32(10016) <> 0
     End Function
 
@@ -329,10 +329,10 @@ Partial Public Class frm_Main
         End If
         Dim address As String = ServerRoot() & _apiEndpoint & "/" & Credential("username") & "/" & Credential("password") & "/" & stream.stream_id & "." & extension
         StreamNameLabel.Text = stream.name
-        If SystemHelpers.LogFileName = "" Then
+        If SystemHelpers.NetworkCache = "" Then
             VideoPlayer.Play(address)
         Else
-            VideoPlayer.Play(address, ":network-caching=" & SystemHelpers.LogFileName)
+            VideoPlayer.Play(address, ":network-caching=" & SystemHelpers.NetworkCache)
         End If
     End Sub
 

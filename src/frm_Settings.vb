@@ -12,7 +12,7 @@ Public Class frm_Settings
 
     Private Sub cb_Language_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles _cb_Language.SelectedIndexChanged
         ' The item's property is read late-bound, so any item type exposing it works.
-        Me._lbl_Author.Text = CStr(SystemHelpers.BuildKey("") & CallByName(Me._cb_Language.SelectedItem, "", CallType.Get))
+        Me._lbl_Author.Text = SystemHelpers.Translate("") & CallByName(Me._cb_Language.SelectedItem, "", CallType.Get)
     End Sub
 
     Private Sub sd_Cache_ValueChanged(sender As System.Object, e As System.EventArgs) Handles _sd_Cache.ValueChanged
@@ -22,16 +22,16 @@ Public Class frm_Settings
     Private Sub btn_Cache_Click(sender As System.Object, e As System.EventArgs) Handles _btn_Cache.Click
         ' Slider value is in seconds and is stored in milliseconds, e.g. 20 becomes "20000" and
         ' the maximum 500 becomes "500000".
-        SystemHelpers.LogFileName = CStr(Me._sd_Cache.Value * 1000)
-        Dim result As String = SystemHelpers.WriteIniValue(SystemHelpers.SettingsFolder & "", "", "", SystemHelpers.LogFileName)
-        Dim DOIT As Integer = MessageBox.Show(SystemHelpers.BuildKey(""), SystemHelpers.DefaultCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        SystemHelpers.NetworkCache = CStr(Me._sd_Cache.Value * 1000)
+        SystemHelpers.WriteIniValue(SystemHelpers.SettingsFolder & "", "", "", SystemHelpers.NetworkCache)
+        MessageBox.Show(SystemHelpers.Translate(""), SystemHelpers.DefaultCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub btn_Change_Language_Click(sender As System.Object, e As System.EventArgs) Handles _btn_Change_Language.Click
         ' The language is written before the prompt, so answering No still leaves the new value in
         ' the settings file.
         SystemHelpers.WriteIniValue(SystemHelpers.SettingsFolder & "", "", "", CStr(CallByName(Me._cb_Language.SelectedItem, "", CallType.Get)))
-        Dim message As String = SystemHelpers.BuildKey("").Replace("", Environment.NewLine)
+        Dim message As String = SystemHelpers.Translate("").Replace("", Environment.NewLine)
         Dim DOIT As Integer = MessageBox.Show(message, SystemHelpers.DefaultCaption, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
         If DOIT = DialogResult.Yes Then
             Application.Restart()
@@ -40,8 +40,8 @@ Public Class frm_Settings
 
     Private Sub frm_Settings_Load(sender As System.Object, e As System.EventArgs)
         ' The saved cache is in milliseconds; the slider shows seconds.
-        If SystemHelpers.LogFileName <> "" Then
-            Me._sd_Cache.Value = CInt(SystemHelpers.LogFileName) \ 1000
+        If SystemHelpers.NetworkCache <> "" Then
+            Me._sd_Cache.Value = CInt(SystemHelpers.NetworkCache) \ 1000
         End If
     End Sub
 

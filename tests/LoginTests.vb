@@ -11,7 +11,7 @@ Public Class LoginTests
     End Function
 
     Private Shared Function SavedNames() As String()
-        Return JArray.Parse(IO.File.ReadAllText(SystemHelpers.DatabaseName)).Select(Function(a) CStr(a("name"))).ToArray()
+        Return JArray.Parse(IO.File.ReadAllText(SystemHelpers.AccountsFile)).Select(Function(a) CStr(a("name"))).ToArray()
     End Function
 
     Private Shared Sub PressFirstAccount(form As frm_Login)
@@ -35,7 +35,7 @@ Public Class LoginTests
             form.PasswordTextBox.Text = "secret"
             form.LoginButton.PerformClick()
             Assert.Equal("Home", form.ItemListView.Items(0).Text)
-            Dim saved As JToken = JArray.Parse(IO.File.ReadAllText(SystemHelpers.DatabaseName))(0)
+            Dim saved As JToken = JArray.Parse(IO.File.ReadAllText(SystemHelpers.AccountsFile))(0)
             Assert.Equal({"Home", "http://example.invalid/", "me", "secret"}, {saved("name"), saved("url"), saved("username"), saved("password")}.Select(Function(v) CStr(v)))
         End Using
     End Sub

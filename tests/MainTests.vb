@@ -57,7 +57,7 @@ Public Class MainTests
         Using form As frm_Main = OpenMain()
             Play(form, "Movies", "Test Movie Two")
             form.StopRadialButton.RaiseClick()
-            WaitFor(Function() form.SeekTrack.Value = 0 AndAlso form.StreamPerformanceLabel.Text = SystemHelpers.BuildKey(Nothing), "the reset")
+            WaitFor(Function() form.SeekTrack.Value = 0 AndAlso form.StreamPerformanceLabel.Text = SystemHelpers.Translate(Nothing), "the reset")
         End Using
     End Sub
 

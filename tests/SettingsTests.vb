@@ -13,9 +13,9 @@ Public Class SettingsTests
                 form._btn_Cache.PerformClick()
             End Using
         End Using
-        SystemHelpers.LogFileName = Nothing
+        SystemHelpers.NetworkCache = Nothing
         SystemHelpers.Initialize()
-        Assert.Equal("30000", SystemHelpers.LogFileName)
+        Assert.Equal("30000", SystemHelpers.NetworkCache)
         Using form As New frm_Settings()
             form.Show()
             Assert.Equal(30, form._sd_Cache.Value)

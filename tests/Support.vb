@@ -43,9 +43,9 @@ Friend Module Support
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         SystemHelpers.UserDataFolder = folder
         SystemHelpers.SettingsFolder = IO.Path.Combine(IO.Directory.CreateDirectory(folder).FullName, "settings.ini")
-        SystemHelpers.LogFileName = Nothing
+        SystemHelpers.NetworkCache = Nothing
         SystemHelpers.Prepare()
-        Return SystemHelpers.DatabaseName
+        Return SystemHelpers.AccountsFile
     End Function
 
     Public Function SignIn(user As String, password As String) As JObject

@@ -1,14 +1,14 @@
 Public Class SystemHelpersTests
     <Fact>
-    Public Sub BuildKeyReadsTheTextTableInTheChosenLanguage()
-        SystemHelpers.KeyLength = 1
+    Public Sub TranslateReadsTheTextTableInTheChosenLanguage()
+        SystemHelpers.LanguageId = 1
         Try
-            Assert.Equal("Empty name", SystemHelpers.BuildKey("9"))
-            Assert.Equal("Playlist", SystemHelpers.BuildKey(""))
-            Assert.Equal("Playlist", SystemHelpers.BuildKey("PageTitle"))
-            Assert.Throws(Of IndexOutOfRangeException)(Function() SystemHelpers.BuildKey("113"))
+            Assert.Equal("Empty name", SystemHelpers.Translate("9"))
+            Assert.Equal("Playlist", SystemHelpers.Translate(""))
+            Assert.Equal("Playlist", SystemHelpers.Translate("PageTitle"))
+            Assert.Throws(Of IndexOutOfRangeException)(Function() SystemHelpers.Translate("113"))
         Finally
-            SystemHelpers.KeyLength = 0
+            SystemHelpers.LanguageId = 0
         End Try
     End Sub
 

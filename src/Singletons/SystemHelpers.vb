@@ -9,8 +9,8 @@ Module SystemHelpers
     Public SettingsFolder As String = System.IO.Path.Combine(AppDataFolder, "IPTVPlayer")
     Public DefaultCaption As String
     Public ErrorPrefix As String
-    Public LogFileName As String
-    Public DatabaseName As String
+    Public NetworkCache As String
+    Public AccountsFile As String
     Public ServerAddress As String
     Public ConfigFileName As String = "NoImage.jpg"
     Public ExportFormat As String
@@ -21,7 +21,7 @@ Module SystemHelpers
     ''' </summary>
     Public MachineId As String = ComputeMd5Hash(Environment.MachineName)
 
-    Public KeyLength As Integer
+    Public LanguageId As Integer
     Public IsDebugMode As Boolean
     Public LicenseKey As String
     Public RetryCount As Integer
@@ -72,21 +72,21 @@ Module SystemHelpers
     ''' </summary>
     Public Sub Initialize()
         DefaultCaption = WindowsIPTVPlayer.My.Application.Info.Title
-        LogFileName = ReadIniValue(SettingsFolder & "", "", "")
+        NetworkCache = ReadIniValue(SettingsFolder & "", "", "")
     End Sub
     ''' <summary>
-    ''' Makes the folder for the accounts file under UserDataFolder; DatabaseName is that file.
+    ''' Makes the folder for the accounts file under UserDataFolder; AccountsFile is that file.
     ''' </summary>
     Public Sub Prepare()
         Dim folder As String = System.IO.Directory.CreateDirectory(System.IO.Path.Combine(UserDataFolder, WindowsIPTVPlayer.My.Application.Info.ProductName)).FullName
-        DatabaseName = System.IO.Path.Combine(folder, "accounts.json")
+        AccountsFile = System.IO.Path.Combine(folder, "accounts.json")
     End Sub
 
     Public Function ReadIniValue(ByVal filePath As String, ByVal section As String, ByVal key As String) As String
         ' A 255-character buffer caps each value; longer values come back truncated, and a missing
         ' key or section gives an empty string, the default passed.
-        Dim result As Integer, buffer As New System.Text.StringBuilder(255)
-        result = GetPrivateProfileString(section, key, "", buffer, buffer.Capacity, filePath)
+        Dim buffer As New System.Text.StringBuilder(255)
+        GetPrivateProfileString(section, key, "", buffer, buffer.Capacity, filePath)
         Return buffer.ToString()
     End Function
     Public Function WriteIniValue(ByVal filePath As String, ByVal section As String, ByVal key As String, Optional ByVal value As String = "") As String
@@ -95,13 +95,13 @@ Module SystemHelpers
         Return buffer.ToString()
     End Function
 
-    Public Function BuildKey(ByVal text As String) As String
-        Return CStr(cls_Language.xTranslate(KeyLength, CUInt(Val(text))))
+    Public Function Translate(ByVal text As String) As String
+        Return CStr(cls_Language.xTranslate(LanguageId, CUInt(Val(text))))
     End Function
     Public Function ShowMessage(ByVal message As String, ByVal titleText As String, ByVal urlText As String, ByVal icon As MessageBoxIcon) As Integer
         Dim header As String = message & Environment.NewLine & Environment.NewLine & Environment.NewLine
-        Dim titleLine As String = BuildKey("PageTitle") & titleText & Environment.NewLine & Environment.NewLine
-        Dim urlLine As String = BuildKey("PageUrl") & Environment.NewLine & Environment.NewLine & urlText
+        Dim titleLine As String = Translate("PageTitle") & titleText & Environment.NewLine & Environment.NewLine
+        Dim urlLine As String = Translate("PageUrl") & Environment.NewLine & Environment.NewLine & urlText
         Dim fullText As String = header & titleLine & urlLine
         Return CInt(MessageBox.Show(fullText, DefaultCaption, MessageBoxButtons.OK, icon))
     End Function
@@ -136,7 +136,7 @@ Module SystemHelpers
         Return result
     End Function
 
-    Public Function IsDefaultValue(ByVal url As String) As Boolean
+    Public Function IsInvalidUrl(ByVal url As String) As Boolean
         Dim pattern As String = "(^http://|^https://|^www\.)[\S]+\.\w{2,4}[\S]*"
         If System.Text.RegularExpressions.Regex.IsMatch(url, pattern) Then
             Return False
@@ -151,10 +151,10 @@ Module SystemHelpers
             If Not editHandle = IntPtr.Zero Then
                 ' wParam 0 hides the cue text while the box has focus; cue text shows only when
                 ' visual styles are enabled.
-                Dim result As Integer = SendMessage(editHandle, &H1501, 0, placeholder)
+                SendMessage(editHandle, CueBannerMessage, 0, placeholder)
             End If
         ElseIf TypeOf target Is System.Windows.Forms.TextBox Then
-            Dim result As Integer = SendMessage(target.Handle, &H1501, 0, placeholder)
+            SendMessage(target.Handle, CueBannerMessage, 0, placeholder)
         End If
     End Sub
 
