@@ -44,7 +44,7 @@ Partial Class frm_Login
         LoadAccounts()
     End Sub
 
-    Private Sub SubmitLogin(sender As Object, e As EventArgs) Handles LoginButton.Click
+    Private Sub CreateAccount(sender As Object, e As EventArgs) Handles LoginButton.Click
         ' Fields go through as typed: empty boxes pass empty strings.
         AddAccount(AccountNameTextBox.Text, ServerTextBox.Text, UsernameTextBox.Text, PasswordTextBox.Text, Nothing)
     End Sub

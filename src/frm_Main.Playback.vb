@@ -186,13 +186,13 @@ Partial Public Class frm_Main
     End Sub
 
     ''' <summary>
-    ''' The result does not depend on pathText and comes from the same resource on every call.
+    ''' The result does not depend on message and comes from the same resource on every call.
     ''' </summary>
-    Private Function TrySetStatusText(ByVal pathText As String) As Boolean
+    Private Function TrySetStatusText(ByVal message As String) As Boolean
         ' StatusLabel is acted on before its new text is set.
         StatusLabel.Refresh()
-        ' The text is a fixed prefix joined with pathText.
-        StatusLabel.Text = SystemHelpers.Translate(EmbeddedStringReader.ReadString(19349)) & pathText
+        ' The text is a fixed prefix joined with message.
+        StatusLabel.Text = SystemHelpers.Translate(EmbeddedStringReader.ReadString(19349)) & message
         Return ResourceReader.ReadInt32(10016) <> 0
     End Function
 

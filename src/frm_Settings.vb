@@ -32,8 +32,8 @@ Public Class frm_Settings
         ' the settings file.
         SystemHelpers.WriteIniValue(SystemHelpers.SettingsFolder & "", "", "", CStr(CallByName(Me._cb_Language.SelectedItem, "", CallType.Get)))
         Dim message As String = SystemHelpers.Translate("").Replace("", Environment.NewLine)
-        Dim DOIT As Integer = MessageBox.Show(message, SystemHelpers.DefaultCaption, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
-        If DOIT = DialogResult.Yes Then
+        Dim answer As Integer = MessageBox.Show(message, SystemHelpers.DefaultCaption, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+        If answer = DialogResult.Yes Then
             Application.Restart()
         End If
     End Sub
