@@ -90,9 +90,8 @@ Module SystemHelpers
         Return buffer.ToString()
     End Function
     Public Function WriteIniValue(ByVal filePath As String, ByVal section As String, ByVal key As String, Optional ByVal value As String = "") As String
-        Dim buffer As New System.Text.StringBuilder(255)
         WritePrivateProfileString(section, key, value, filePath)
-        Return buffer.ToString()
+        Return ""
     End Function
 
     Public Function Translate(ByVal text As String) As String
@@ -122,7 +121,7 @@ Module SystemHelpers
             Dim code As Integer = 0
             Do
                 code = generator.Next(32, 127)
-            Loop Until (code < 48) = False And (code > 57) = False Or (code < 65) = False And (code > 90) = False Or (code < 97) = False And (code > 122) = False
+            Loop Until code >= 48 And code <= 57 Or code >= 65 And code <= 90 Or code >= 97 And code <= 122
             result = result & Chr(code)
         Next
         Return result
