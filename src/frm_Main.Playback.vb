@@ -36,8 +36,7 @@ Partial Public Class frm_Main
 
     Private Sub SelectAudioTrack(sender As Object, e As EventArgs) Handles AudioTracksComboBox.SelectedIndexChanged
         If Not _audioTracksLoaded Then
-            ' The player's track list is copied with ToList before it goes to the combo box, so
-            ' the box gets a snapshot. Later track changes in the player need another load.
+            ' The combo lists the player's tracks in the player's order, so its index picks the track.
             VideoPlayer.Audio.Tracks.Current = VideoPlayer.Audio.Tracks.All.ToList()(AudioTracksComboBox.SelectedIndex)
         End If
     End Sub
